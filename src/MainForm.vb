@@ -1,0 +1,253 @@
+Partial Public Class MainForm
+    Inherits Form
+
+    <Serializable>
+    Public Class Zone
+        Public Property Id As String
+        Public Property Name As String
+        Public Property ValveNumber As Integer
+        Public Property PlantType As String
+        Public Property FlowRate As Double
+        Public Property IsRunning As Boolean = False
+        Public Property WaterUsed As Double = 0
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(zoneId As String, zoneName As String, valve As Integer, plant As String, rate As Double)
+            Id = zoneId
+            Name = zoneName
+            ValveNumber = valve
+            PlantType = plant
+            FlowRate = rate
+        End Sub
+    End Class
+
+    <Serializable>
+    Public Class Schedule
+        Public Property Id As String
+        Public Property Name As String
+        Public Property ZoneId As String
+        Public Property StartTime As Date
+        Public Property DurationMinutes As Integer
+        Public Property Days As List(Of DayOfWeek)
+        Public Property Enabled As Boolean = True
+        Public Property IsRunning As Boolean = False
+
+        Public Sub New()
+            ' Days is never Nothing after construction, so callers can add to it directly.
+            Days = New List(Of DayOfWeek)()
+        End Sub
+    End Class
+
+    <Serializable>
+    Public Class Sensor
+        Public Property Id As String
+        Public Property ZoneId As String
+        ''' <summary>
+        ''' The default moisture of 50 sits inside the default 30–80 band.
+        ''' </summary>
+        Public Property Moisture As Double = 50
+        Public Property MinMoisture As Double = 30
+        Public Property MaxMoisture As Double = 80
+        Public Property IsEnabled As Boolean = True
+    End Class
+
+    Public Class LogEntry
+        Public Property Timestamp As Date
+        Public Property Level As String
+        Public Property Source As String
+        Public Property Message As String
+
+        Public Sub New(entryLevel As String, entrySource As String, entryMessage As String)
+            ' Stamped with local time when the entry is created, not when it is written out.
+            Timestamp = DateTime.Now
+            Level = entryLevel
+            Source = entrySource
+            Message = entryMessage
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Every list element type here is marked Serializable, so the whole graph can be serialized
+    ''' together.
+    ''' </summary>
+    <Serializable>
+    Public Class SystemData
+        Public Property Zones As List(Of Zone) = New List(Of Zone)()
+        Public Property Schedules As List(Of Schedule) = New List(Of Schedule)()
+        Public Property Sensors As List(Of Sensor) = New List(Of Sensor)()
+    End Class
+
+#Region "1. Advanced Weather Station Integration"
+    ' -------------------------------------------------------------------------
+    ' 1. ADVANCED WEATHER STATION INTEGRATION & EVAPOTRANSPIRATION
+    ' -------------------------------------------------------------------------
+
+    Partial Public Class AdvancedOperationsManager
+        Implements IDisposable
+
+        Public Event AlertRaised As AlertEventHandler
+        Public Event StatusChanged As StatusEventHandler
+        Public Event ProgressChanged As ProgressEventHandler
+        Public Event NextRunChanged As NextRunEventHandler
+        Public Event LogMessage As Action(Of String, String, String)
+
+        Private weatherHistory As List(Of WeatherReading) = New List(Of WeatherReading)()
+        Private etRecords As List(Of EvapotranspirationRecord) = New List(Of EvapotranspirationRecord)()
+        Private irrigationRuns As List(Of IrrigationRun) = New List(Of IrrigationRun)()
+        Private operations As List(Of ActiveOperation) = New List(Of ActiveOperation)()
+        Private notifications As List(Of Notification) = New List(Of Notification)()
+        Private notificationHistory As List(Of Notification) = New List(Of Notification)()
+        Private zoneStates As Dictionary(Of String, ZoneState) = New Dictionary(Of String, ZoneState)()
+
+        Private leakThreshold As Double = 0.004
+        Private maxActiveZones As Integer = 5
+        Private temperatureLimit As Double = 25.0
+        Private alertThreshold As Integer = 3
+        Private rainDelayHours As Integer = 0
+        Private seasonalAdjustment As Double = 100.0
+
+        Private syncRoot As Object = New Object()
+
+        Private isProcessing As Boolean = False
+        Private state As ManagerState = ManagerState.Idle
+        Private lastRunTime As Date? = Nothing
+        Private currentOperation As ActiveOperation = Nothing
+        Private pendingRuns As List(Of IrrigationRun) = New List(Of IrrigationRun)()
+        Private isPaused As Boolean = False
+        Private lastCheckTime As Date? = Nothing
+        Private consecutiveFailures As Integer = 0
+        Private pendingCommands As Queue(Of String) = New Queue(Of String)()
+        Private lastAlertTimes As Dictionary(Of String, Date) = New Dictionary(Of String, Date)()
+        Private alertCooldownMinutes As Integer = 60
+
+        Public Sub New()
+            ' CRITICAL-004: RESTORE DEFAULTS on fresh start
+            RestoreDefaults()
+            Log("INFO", "AdvancedManager", "Irrigation Advanced Operations Manager initialized.")
+        End Sub
+
+        ''' <summary>
+        ''' Resets only the tunable limits. An active rain delay survives.
+        ''' </summary>
+        Private Sub RestoreDefaults()
+            maxActiveZones = 5
+            temperatureLimit = 25.0
+            alertThreshold = 3
+            leakThreshold = 0.004
+            seasonalAdjustment = 100.0
+        End Sub
+
+        Public Sub UpdateThresholds(maxZones As Integer, maxTemperature As Double, triggerThreshold As Integer, leakLimit As Double)
+            SyncLock syncRoot
+                ' Floors: at least one zone, a 5°C limit, and non-negative trigger and leak
+                ' values.
+                maxActiveZones = Math.Max(1, maxZones)
+                temperatureLimit = Math.Max(5, maxTemperature)
+                alertThreshold = Math.Max(0, triggerThreshold)
+                leakThreshold = Math.Max(0, leakLimit)
+            End SyncLock
+            Log("INFO", "Config", "System thresholds updated successfully.")
+        End Sub
+
+        Public Sub SetSeasonalAdjustment(percent As Double)
+            ' Out-of-range values are clamped rather than rejected. For example, 250 becomes 200
+            ' and -10 becomes 0.
+            If percent < 0 OrElse percent > 200 Then
+                Log("WARN", "Config", "Seasonal adjustment out of bounds (0-200%). Clamped.")
+                percent = Math.Max(0, Math.Min(200, percent))
+            End If
+            seasonalAdjustment = percent
+            Log("INFO", "Config", $"Global seasonal adjustment set to {percent}%.")
+        End Sub
+
+        Public Sub SetRainDelay(hours As Integer)
+            ' Negative hours are stored as zero. Only positive input raises the notification.
+            rainDelayHours = Math.Max(0, hours)
+            If hours > 0 Then
+                AddNotification(NotificationType.Weather, "Weather Override", "Rain Delay Activated", $"All schedules suspended for {hours} hours due to manual rain delay.")
+                Log("ACTION", "Weather", $"Rain delay activated for {hours} hours.")
+            Else
+                Log("ACTION", "Weather", "Rain delay deactivated.")
+            End If
+        End Sub
+
+        Private Sub Log(level As String, source As String, message As String)
+            ' With no subscribers, this is a no-op and messages are dropped.
+            RaiseEvent LogMessage(level, source, message)
+        End Sub
+
+        Public Sub IngestWeatherData(reading As WeatherReading)
+            If reading Is Nothing Then Return
+
+            SyncLock syncRoot
+                weatherHistory.Add(reading)
+                ' Caps history at 365 entries. Each add exceeds the cap by at most one, so
+                ' removing the first-added entry is enough.
+                If weatherHistory.Count > 365 Then weatherHistory.RemoveAt(0)
+            End SyncLock
+
+            ' Runs outside the lock because it takes the lock itself. Its errors are logged and
+            ' swallowed, so the rain check below still runs.
+            CalculateEvapotranspiration(reading)
+
+            ' Either condition alone triggers the delay, for example 80% probability with no rain
+            ' yet, or 6 mm already fallen.
+            If reading.PrecipitationProbability >= 80 OrElse reading.Precipitation > 5.0 Then
+                ' An active delay is neither reset nor extended by further rainy readings.
+                If rainDelayHours <= 0 Then
+                    SetRainDelay(24)
+                End If
+            End If
+
+            Log("INFO", "Weather", $"Weather data ingested: {reading.Condition}, Temp: {reading.AvgTemperature}°C, Rain: {reading.Precipitation}mm")
+        End Sub
+
+        Private Sub CalculateEvapotranspiration(reading As WeatherReading)
+            Try
+                Dim referenceEt As Double = CalculateReferenceEt(reading)
+                Dim record As New EvapotranspirationRecord With {
+                    .RecordDate = reading.Timestamp,
+                    .ReferenceEt = referenceEt,
+                    .AdjustmentFactor = seasonalAdjustment / 100.0,
+                    .Weather = reading
+                }
+
+                SyncLock syncRoot
+                    ' Keeps one record per calendar day. Re-ingesting a day replaces its earlier
+                    ' record instead of adding another.
+                    etRecords.RemoveAll(Function(existing) existing.RecordDate.Date = record.RecordDate.Date)
+                    etRecords.Add(record)
+                End SyncLock
+
+                Log("INFO", "ET Engine", $"Calculated Reference ET0: {referenceEt:F2} mm/day for {reading.Timestamp:yyyy-MM-dd}")
+            Catch ex As Exception
+                Log("ERROR", "ET Engine", $"Failed to calculate ET: {ex.Message}")
+            End Try
+        End Sub
+
+        Private Function CalculateReferenceEt(reading As WeatherReading) As Double
+            Dim maxTemp As Double = reading.MaxTemperature
+            Dim minTemp As Double = reading.MinTemperature
+            Dim avgTemp As Double = reading.AvgTemperature
+            ' Forces a 5°C spread when max does not exceed min, so the square-root term never
+            ' collapses to zero.
+            If maxTemp <= minTemp Then maxTemp = minTemp + 5
+
+            Dim radiation As Double = GetExtraterrestrialRadiation(reading.Timestamp)
+            ' Hargreaves reference ET. With radiation 15, average 20°C and a 9°C spread: 0.0023 ×
+            ' 15 × 37.8 × 3 ≈ 3.91 mm/day.
+            Dim et0 As Double = 0.0023 * radiation * (avgTemp + 17.8) * Math.Sqrt(Math.Max(0, maxTemp - minTemp))
+            ' These multipliers compound. A dry, windy, overcast day gives 1.1 × 1.05 × 0.8 =
+            ' 0.924.
+            If reading.Humidity < 30 Then et0 *= 1.1
+            If reading.WindSpeed > 20 Then et0 *= 1.05
+            If reading.Condition = WeatherCondition.Overcast OrElse reading.Condition = WeatherCondition.Rain Then et0 *= 0.8
+            ' Averages below -17.8°C make the formula negative, so the result is floored at zero.
+            Return Math.Max(0, et0)
+        End Function
+    End Class
+#End Region
+
+End Class
