@@ -669,8 +669,4 @@ Partial Class ConsentManagerForm
 
     End Sub
 
-    Friend WithEvents MainMenuStrip As MenuStrip
-    Friend WithEvents FileToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ToolsToolStripMenuItem As ToolStripMenuItem
 End Class

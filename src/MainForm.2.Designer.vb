@@ -7,745 +7,745 @@ Partial Class MainForm
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container()
-        Me.MainMenu = New System.Windows.Forms.MenuStrip()
-        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FileMenuSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainMenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.MenuStripFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripFileSaveConfig = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripFileLoadConfig = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripFileSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MenuStripFileExit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripTools = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripToolsSimulateSensors = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripToolsEmergencyStop = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripHelp = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStripHelpAbout = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainToolStrip = New System.Windows.Forms.ToolStrip()
-        Me.ToolbarOpenButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolbarSaveButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolbarDeleteButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolbarRefreshButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolbarSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolbarHelpButton = New System.Windows.Forms.ToolStripButton()
-        Me.MainTabs = New System.Windows.Forms.TabControl()
-        Me.PagesTab = New System.Windows.Forms.TabPage()
-        Me.SettingsTab = New System.Windows.Forms.TabPage()
-        Me.LogTab = New System.Windows.Forms.TabPage()
-        Me.AboutTab = New System.Windows.Forms.TabPage()
-        Me.StatusBar = New System.Windows.Forms.StatusStrip()
-        Me.StatusMessageLabel = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusTimeLabel = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusCountLabel = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripButtonDashboard = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonZones = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonSchedules = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonSensors = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButtonEmergencyStop = New System.Windows.Forms.ToolStripButton()
+        Me.MainTabControl = New System.Windows.Forms.TabControl()
+        Me.TabPageDashboard = New System.Windows.Forms.TabPage()
+        Me.TabPageZones = New System.Windows.Forms.TabPage()
+        Me.TabPageSchedules = New System.Windows.Forms.TabPage()
+        Me.TabPageSensorsLogs = New System.Windows.Forms.TabPage()
+        Me.MainStatusStrip = New System.Windows.Forms.StatusStrip()
+        Me.StatusLabelSystemTime = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.StatusLabelSystemStatus = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.StatusLabelActiveZones = New System.Windows.Forms.ToolStripStatusLabel()
         Me.StatusProgressBar = New System.Windows.Forms.ToolStripProgressBar()
-        Me.OuterSplitter = New System.Windows.Forms.SplitContainer()
-        Me.PagesGroup = New System.Windows.Forms.GroupBox()
-        Me.PagesLabel = New System.Windows.Forms.Label()
-        Me.TitleLabel = New System.Windows.Forms.Label()
-        Me.DescriptionLabel = New System.Windows.Forms.Label()
-        Me.ListHeaderLabel = New System.Windows.Forms.Label()
-        Me.DetailLabel = New System.Windows.Forms.Label()
-        Me.NotesLabel = New System.Windows.Forms.Label()
-        Me.DetailsGroup = New System.Windows.Forms.GroupBox()
-        Me.PagesGrid = New System.Windows.Forms.DataGridView()
-        Me.NotesGroup = New System.Windows.Forms.GroupBox()
-        Me.NotesBox = New System.Windows.Forms.RichTextBox()
-        Me.InnerSplitter = New System.Windows.Forms.SplitContainer()
-        Me.GridGroup = New System.Windows.Forms.GroupBox()
-        Me.SelectedPagesGrid = New System.Windows.Forms.DataGridView()
-        Me.EditGroup = New System.Windows.Forms.GroupBox()
-        Me.NameLabel = New System.Windows.Forms.Label()
-        Me.NameTextBox = New System.Windows.Forms.TextBox()
-        Me.SizeLabel = New System.Windows.Forms.Label()
-        Me.SizeTextBox = New System.Windows.Forms.TextBox()
-        Me.PathLabel = New System.Windows.Forms.Label()
-        Me.IntervalUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.IntervalLabel = New System.Windows.Forms.Label()
-        Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
-        Me.CategoryLabel = New System.Windows.Forms.Label()
-        Me.CountUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.ApplyButton = New System.Windows.Forms.Button()
-        Me.CancelButton = New System.Windows.Forms.Button()
-        Me.ResetButton = New System.Windows.Forms.Button()
-        Me.SearchButton = New System.Windows.Forms.Button()
-        Me.ContentSplitter = New System.Windows.Forms.SplitContainer()
-        Me.SearchGroup = New System.Windows.Forms.GroupBox()
-        Me.ResultsGrid = New System.Windows.Forms.DataGridView()
-        Me.ResultsGroup = New System.Windows.Forms.GroupBox()
-        Me.ResultsLabel = New System.Windows.Forms.Label()
-        Me.SearchTextBox = New System.Windows.Forms.TextBox()
-        Me.SearchLabel = New System.Windows.Forms.Label()
-        Me.FilterTextBox = New System.Windows.Forms.TextBox()
-        Me.FilterLabel = New System.Windows.Forms.Label()
-        Me.ScheduleZoneComboBox = New System.Windows.Forms.ComboBox()
-        Me.ScheduleStartTimeLabel = New System.Windows.Forms.Label()
-        Me.ScheduleStartTimePicker = New System.Windows.Forms.DateTimePicker()
-        Me.ScheduleDurationLabel = New System.Windows.Forms.Label()
-        Me.ScheduleDurationUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.ScheduleDaysLabel = New System.Windows.Forms.Label()
-        Me.ScheduleDaysList = New System.Windows.Forms.CheckedListBox()
-        Me.ScheduleEnabledCheckBox = New System.Windows.Forms.CheckBox()
-        Me.AddScheduleButton = New System.Windows.Forms.Button()
-        Me.UpdateScheduleButton = New System.Windows.Forms.Button()
-        Me.DeleteScheduleButton = New System.Windows.Forms.Button()
-        Me.SensorsLogsSplitter = New System.Windows.Forms.SplitContainer()
-        Me.SensorConfigSplitter = New System.Windows.Forms.SplitContainer()
-        Me.SensorsGroup = New System.Windows.Forms.GroupBox()
-        Me.SensorsGrid = New System.Windows.Forms.DataGridView()
-        Me.ThresholdGroup = New System.Windows.Forms.GroupBox()
-        Me.MinMoistureLabel = New System.Windows.Forms.Label()
-        Me.MinMoistureUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.MaxMoistureLabel = New System.Windows.Forms.Label()
-        Me.MaxMoistureUpDown = New System.Windows.Forms.NumericUpDown()
-        Me.SensorZoneLabel = New System.Windows.Forms.Label()
-        Me.SensorZoneComboBox = New System.Windows.Forms.ComboBox()
-        Me.UpdateThresholdsButton = New System.Windows.Forms.Button()
-        Me.LogsGroup = New System.Windows.Forms.GroupBox()
-        Me.LogsGrid = New System.Windows.Forms.DataGridView()
-        Me.ClearLogsButton = New System.Windows.Forms.Button()
-        Me.ExportLogsButton = New System.Windows.Forms.Button()
-        Me.ClockTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.SensorTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.ValveTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.MainMenu.SuspendLayout()
+        Me.DashboardSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.GroupBoxSystemOverview = New System.Windows.Forms.GroupBox()
+        Me.LabelMasterStatusTitle = New System.Windows.Forms.Label()
+        Me.LabelMasterStatusValue = New System.Windows.Forms.Label()
+        Me.LabelActiveZoneCountTitle = New System.Windows.Forms.Label()
+        Me.LabelActiveZoneCountValue = New System.Windows.Forms.Label()
+        Me.LabelWaterUsageTitle = New System.Windows.Forms.Label()
+        Me.LabelWaterUsageValue = New System.Windows.Forms.Label()
+        Me.GroupBoxActiveValves = New System.Windows.Forms.GroupBox()
+        Me.DataGridViewActiveValves = New System.Windows.Forms.DataGridView()
+        Me.GroupBoxRecentActivity = New System.Windows.Forms.GroupBox()
+        Me.RichTextBoxRecentActivity = New System.Windows.Forms.RichTextBox()
+        Me.ZonesSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.GroupBoxZoneList = New System.Windows.Forms.GroupBox()
+        Me.DataGridViewZoneList = New System.Windows.Forms.DataGridView()
+        Me.GroupBoxZoneConfiguration = New System.Windows.Forms.GroupBox()
+        Me.LabelZoneId = New System.Windows.Forms.Label()
+        Me.TextBoxZoneId = New System.Windows.Forms.TextBox()
+        Me.LabelZoneName = New System.Windows.Forms.Label()
+        Me.TextBoxZoneName = New System.Windows.Forms.TextBox()
+        Me.LabelZoneHardwarePin = New System.Windows.Forms.Label()
+        Me.NumericUpDownZonePin = New System.Windows.Forms.NumericUpDown()
+        Me.LabelZoneType = New System.Windows.Forms.Label()
+        Me.ComboBoxZoneType = New System.Windows.Forms.ComboBox()
+        Me.LabelZoneMaxFlowRate = New System.Windows.Forms.Label()
+        Me.NumericUpDownZoneMaxFlow = New System.Windows.Forms.NumericUpDown()
+        Me.ButtonZoneAdd = New System.Windows.Forms.Button()
+        Me.ButtonZoneUpdate = New System.Windows.Forms.Button()
+        Me.ButtonZoneDelete = New System.Windows.Forms.Button()
+        Me.ButtonZoneClearForm = New System.Windows.Forms.Button()
+        Me.SchedulesSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.GroupBoxScheduleList = New System.Windows.Forms.GroupBox()
+        Me.DataGridViewScheduleList = New System.Windows.Forms.DataGridView()
+        Me.GroupBoxScheduleConfiguration = New System.Windows.Forms.GroupBox()
+        Me.LabelScheduleId = New System.Windows.Forms.Label()
+        Me.TextBoxScheduleId = New System.Windows.Forms.TextBox()
+        Me.LabelScheduleName = New System.Windows.Forms.Label()
+        Me.TextBoxScheduleName = New System.Windows.Forms.TextBox()
+        Me.LabelScheduleAssignedZone = New System.Windows.Forms.Label()
+        Me.ComboBoxScheduleZone = New System.Windows.Forms.ComboBox()
+        Me.LabelScheduleStartTime = New System.Windows.Forms.Label()
+        Me.DateTimePickerScheduleStart = New System.Windows.Forms.DateTimePicker()
+        Me.LabelScheduleDuration = New System.Windows.Forms.Label()
+        Me.NumericUpDownScheduleDuration = New System.Windows.Forms.NumericUpDown()
+        Me.LabelScheduleDays = New System.Windows.Forms.Label()
+        Me.CheckedListBoxScheduleDays = New System.Windows.Forms.CheckedListBox()
+        Me.CheckBoxScheduleEnabled = New System.Windows.Forms.CheckBox()
+        Me.ButtonScheduleAdd = New System.Windows.Forms.Button()
+        Me.ButtonScheduleUpdate = New System.Windows.Forms.Button()
+        Me.ButtonScheduleDelete = New System.Windows.Forms.Button()
+        Me.SensorsLogsSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.SensorsTopSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.GroupBoxSensorList = New System.Windows.Forms.GroupBox()
+        Me.DataGridViewSensorList = New System.Windows.Forms.DataGridView()
+        Me.GroupBoxSensorThresholds = New System.Windows.Forms.GroupBox()
+        Me.LabelSensorMinMoisture = New System.Windows.Forms.Label()
+        Me.NumericUpDownSensorMinMoisture = New System.Windows.Forms.NumericUpDown()
+        Me.LabelSensorMaxMoisture = New System.Windows.Forms.Label()
+        Me.NumericUpDownSensorMaxMoisture = New System.Windows.Forms.NumericUpDown()
+        Me.LabelSensorAssignedZone = New System.Windows.Forms.Label()
+        Me.ComboBoxSensorZone = New System.Windows.Forms.ComboBox()
+        Me.ButtonSensorUpdateThresholds = New System.Windows.Forms.Button()
+        Me.GroupBoxSystemLogs = New System.Windows.Forms.GroupBox()
+        Me.DataGridViewSystemLogs = New System.Windows.Forms.DataGridView()
+        Me.ButtonLogClear = New System.Windows.Forms.Button()
+        Me.ButtonLogExport = New System.Windows.Forms.Button()
+        Me.TimerSystemClock = New System.Windows.Forms.Timer(Me._components)
+        Me.TimerSensorPoller = New System.Windows.Forms.Timer(Me._components)
+        Me.TimerScheduleEngine = New System.Windows.Forms.Timer(Me._components)
+        Me.MainMenuStrip.SuspendLayout()
         Me.MainToolStrip.SuspendLayout()
-        Me.MainTabs.SuspendLayout()
-        Me.PagesTab.SuspendLayout()
-        Me.SettingsTab.SuspendLayout()
-        Me.LogTab.SuspendLayout()
-        Me.AboutTab.SuspendLayout()
-        CType(Me.OuterSplitter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.OuterSplitter.Panel1.SuspendLayout()
-        Me.OuterSplitter.Panel2.SuspendLayout()
-        Me.OuterSplitter.SuspendLayout()
-        Me.PagesGroup.SuspendLayout()
-        Me.DetailsGroup.SuspendLayout()
-        CType(Me.PagesGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.NotesGroup.SuspendLayout()
-        CType(Me.InnerSplitter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.InnerSplitter.Panel1.SuspendLayout()
-        Me.InnerSplitter.Panel2.SuspendLayout()
-        Me.InnerSplitter.SuspendLayout()
-        Me.GridGroup.SuspendLayout()
-        CType(Me.SelectedPagesGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.EditGroup.SuspendLayout()
-        CType(Me.IntervalUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.CountUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ContentSplitter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ContentSplitter.Panel1.SuspendLayout()
-        Me.ContentSplitter.Panel2.SuspendLayout()
-        Me.ContentSplitter.SuspendLayout()
-        Me.SearchGroup.SuspendLayout()
-        CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ResultsGroup.SuspendLayout()
-        CType(Me.ScheduleDurationUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.SensorsLogsSplitter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.SensorsLogsSplitter.Panel1.SuspendLayout()
-        Me.SensorsLogsSplitter.Panel2.SuspendLayout()
-        Me.SensorsLogsSplitter.SuspendLayout()
-        CType(Me.SensorConfigSplitter, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.SensorConfigSplitter.Panel1.SuspendLayout()
-        Me.SensorConfigSplitter.Panel2.SuspendLayout()
-        Me.SensorConfigSplitter.SuspendLayout()
-        Me.SensorsGroup.SuspendLayout()
-        CType(Me.SensorsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ThresholdGroup.SuspendLayout()
-        CType(Me.MinMoistureUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.MaxMoistureUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.LogsGroup.SuspendLayout()
-        CType(Me.LogsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.StatusBar.SuspendLayout()
+        Me.MainTabControl.SuspendLayout()
+        Me.TabPageDashboard.SuspendLayout()
+        Me.TabPageZones.SuspendLayout()
+        Me.TabPageSchedules.SuspendLayout()
+        Me.TabPageSensorsLogs.SuspendLayout()
+        CType(Me.DashboardSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.DashboardSplitContainer.Panel1.SuspendLayout()
+        Me.DashboardSplitContainer.Panel2.SuspendLayout()
+        Me.DashboardSplitContainer.SuspendLayout()
+        Me.GroupBoxSystemOverview.SuspendLayout()
+        Me.GroupBoxActiveValves.SuspendLayout()
+        CType(Me.DataGridViewActiveValves, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxRecentActivity.SuspendLayout()
+        CType(Me.ZonesSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ZonesSplitContainer.Panel1.SuspendLayout()
+        Me.ZonesSplitContainer.Panel2.SuspendLayout()
+        Me.ZonesSplitContainer.SuspendLayout()
+        Me.GroupBoxZoneList.SuspendLayout()
+        CType(Me.DataGridViewZoneList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxZoneConfiguration.SuspendLayout()
+        CType(Me.NumericUpDownZonePin, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDownZoneMaxFlow, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SchedulesSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SchedulesSplitContainer.Panel1.SuspendLayout()
+        Me.SchedulesSplitContainer.Panel2.SuspendLayout()
+        Me.SchedulesSplitContainer.SuspendLayout()
+        Me.GroupBoxScheduleList.SuspendLayout()
+        CType(Me.DataGridViewScheduleList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxScheduleConfiguration.SuspendLayout()
+        CType(Me.NumericUpDownScheduleDuration, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SensorsLogsSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SensorsLogsSplitContainer.Panel1.SuspendLayout()
+        Me.SensorsLogsSplitContainer.Panel2.SuspendLayout()
+        Me.SensorsLogsSplitContainer.SuspendLayout()
+        CType(Me.SensorsTopSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SensorsTopSplitContainer.Panel1.SuspendLayout()
+        Me.SensorsTopSplitContainer.Panel2.SuspendLayout()
+        Me.SensorsTopSplitContainer.SuspendLayout()
+        Me.GroupBoxSensorList.SuspendLayout()
+        CType(Me.DataGridViewSensorList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxSensorThresholds.SuspendLayout()
+        CType(Me.NumericUpDownSensorMinMoisture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NumericUpDownSensorMaxMoisture, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBoxSystemLogs.SuspendLayout()
+        CType(Me.DataGridViewSystemLogs, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainStatusStrip.SuspendLayout()
         Me.SuspendLayout()
         '
-        'MainMenu
+        'MainMenuStrip
         '
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.EditMenuItem, Me.HelpMenuItem})
-        Me.MainMenu.Location = New System.Drawing.Point(0, 0)
-        Me.MainMenu.Name = "MainMenuStrip"
-        Me.MainMenu.Size = New System.Drawing.Size(1280, 24)
-        Me.MainMenu.TabIndex = 0
-        Me.MainMenu.Text = "MenuStrip1"
+        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuStripFile, Me.MenuStripTools, Me.MenuStripHelp})
+        Me.MainMenuStrip.Location = New System.Drawing.Point(0, 0)
+        Me.MainMenuStrip.Name = "MainMenuStrip"
+        Me.MainMenuStrip.Size = New System.Drawing.Size(1280, 24)
+        Me.MainMenuStrip.TabIndex = 0
+        Me.MainMenuStrip.Text = "MenuStrip1"
         '
-        'FileMenuItem
+        'MenuStripFile
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.SaveMenuItem, Me.FileMenuSeparator, Me.ExitMenuItem})
-        Me.FileMenuItem.Name = "MenuStripFile"
-        Me.FileMenuItem.Size = New System.Drawing.Size(37, 20)
-        Me.FileMenuItem.Text = "&File"
+        Me.MenuStripFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuStripFileSaveConfig, Me.MenuStripFileLoadConfig, Me.MenuStripFileSeparator1, Me.MenuStripFileExit})
+        Me.MenuStripFile.Name = "MenuStripFile"
+        Me.MenuStripFile.Size = New System.Drawing.Size(37, 20)
+        Me.MenuStripFile.Text = "&File"
         '
-        'OpenMenuItem
+        'MenuStripFileSaveConfig
         '
-        Me.OpenMenuItem.Name = "MenuStripFileSaveConfig"
-        Me.OpenMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.OpenMenuItem.Text = "&Save Configuration"
+        Me.MenuStripFileSaveConfig.Name = "MenuStripFileSaveConfig"
+        Me.MenuStripFileSaveConfig.Size = New System.Drawing.Size(180, 22)
+        Me.MenuStripFileSaveConfig.Text = "&Save Configuration"
         '
-        'SaveMenuItem
+        'MenuStripFileLoadConfig
         '
-        Me.SaveMenuItem.Name = "MenuStripFileLoadConfig"
-        Me.SaveMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.SaveMenuItem.Text = "&Load Configuration"
+        Me.MenuStripFileLoadConfig.Name = "MenuStripFileLoadConfig"
+        Me.MenuStripFileLoadConfig.Size = New System.Drawing.Size(180, 22)
+        Me.MenuStripFileLoadConfig.Text = "&Load Configuration"
         '
-        'FileMenuSeparator
+        'MenuStripFileSeparator1
         '
-        Me.FileMenuSeparator.Name = "MenuStripFileSeparator1"
-        Me.FileMenuSeparator.Size = New System.Drawing.Size(177, 6)
+        Me.MenuStripFileSeparator1.Name = "MenuStripFileSeparator1"
+        Me.MenuStripFileSeparator1.Size = New System.Drawing.Size(177, 6)
         '
-        'ExitMenuItem
+        'MenuStripFileExit
         '
-        Me.ExitMenuItem.Name = "MenuStripFileExit"
-        Me.ExitMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.ExitMenuItem.Text = "E&xit"
+        Me.MenuStripFileExit.Name = "MenuStripFileExit"
+        Me.MenuStripFileExit.Size = New System.Drawing.Size(180, 22)
+        Me.MenuStripFileExit.Text = "E&xit"
         '
-        'EditMenuItem
+        'MenuStripTools
         '
-        Me.EditMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem})
-        Me.EditMenuItem.Name = "MenuStripTools"
-        Me.EditMenuItem.Size = New System.Drawing.Size(46, 20)
-        Me.EditMenuItem.Text = "&Tools"
+        Me.MenuStripTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuStripToolsSimulateSensors, Me.MenuStripToolsEmergencyStop})
+        Me.MenuStripTools.Name = "MenuStripTools"
+        Me.MenuStripTools.Size = New System.Drawing.Size(46, 20)
+        Me.MenuStripTools.Text = "&Tools"
         '
-        'CopyMenuItem
+        'MenuStripToolsSimulateSensors
         '
-        Me.CopyMenuItem.CheckOnClick = True
-        Me.CopyMenuItem.Name = "MenuStripToolsSimulateSensors"
-        Me.CopyMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me.CopyMenuItem.Text = "Simulate &Sensor Data"
+        Me.MenuStripToolsSimulateSensors.CheckOnClick = True
+        Me.MenuStripToolsSimulateSensors.Name = "MenuStripToolsSimulateSensors"
+        Me.MenuStripToolsSimulateSensors.Size = New System.Drawing.Size(200, 22)
+        Me.MenuStripToolsSimulateSensors.Text = "Simulate &Sensor Data"
         '
-        'PasteMenuItem
+        'MenuStripToolsEmergencyStop
         '
-        Me.PasteMenuItem.Name = "MenuStripToolsEmergencyStop"
-        Me.PasteMenuItem.Size = New System.Drawing.Size(200, 22)
-        Me.PasteMenuItem.Text = "&Emergency Stop All Valves"
-        Me.PasteMenuItem.ForeColor = System.Drawing.Color.Red
+        Me.MenuStripToolsEmergencyStop.Name = "MenuStripToolsEmergencyStop"
+        Me.MenuStripToolsEmergencyStop.Size = New System.Drawing.Size(200, 22)
+        Me.MenuStripToolsEmergencyStop.Text = "&Emergency Stop All Valves"
+        Me.MenuStripToolsEmergencyStop.ForeColor = System.Drawing.Color.Red
         '
-        'HelpMenuItem
+        'MenuStripHelp
         '
-        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutMenuItem})
-        Me.HelpMenuItem.Name = "MenuStripHelp"
-        Me.HelpMenuItem.Size = New System.Drawing.Size(44, 20)
-        Me.HelpMenuItem.Text = "&Help"
+        Me.MenuStripHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuStripHelpAbout})
+        Me.MenuStripHelp.Name = "MenuStripHelp"
+        Me.MenuStripHelp.Size = New System.Drawing.Size(44, 20)
+        Me.MenuStripHelp.Text = "&Help"
         '
-        'AboutMenuItem
+        'MenuStripHelpAbout
         '
-        Me.AboutMenuItem.Name = "MenuStripHelpAbout"
-        Me.AboutMenuItem.Size = New System.Drawing.Size(180, 22)
-        Me.AboutMenuItem.Text = "&About"
+        Me.MenuStripHelpAbout.Name = "MenuStripHelpAbout"
+        Me.MenuStripHelpAbout.Size = New System.Drawing.Size(180, 22)
+        Me.MenuStripHelpAbout.Text = "&About"
         '
         'MainToolStrip
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolbarOpenButton, Me.ToolbarSaveButton, Me.ToolbarDeleteButton, Me.ToolbarRefreshButton, Me.ToolbarSeparator, Me.ToolbarHelpButton})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonDashboard, Me.ToolStripButtonZones, Me.ToolStripButtonSchedules, Me.ToolStripButtonSensors, Me.ToolStripSeparator1, Me.ToolStripButtonEmergencyStop})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 24)
         Me.MainToolStrip.Name = "MainToolStrip"
         Me.MainToolStrip.Size = New System.Drawing.Size(1280, 25)
         Me.MainToolStrip.TabIndex = 1
         Me.MainToolStrip.Text = "ToolStrip1"
         '
-        'ToolbarOpenButton
+        'ToolStripButtonDashboard
         '
-        Me.ToolbarOpenButton.CheckOnClick = True
-        Me.ToolbarOpenButton.Name = "ToolStripButtonDashboard"
-        Me.ToolbarOpenButton.Size = New System.Drawing.Size(81, 22)
-        Me.ToolbarOpenButton.Text = "Dashboard"
+        Me.ToolStripButtonDashboard.CheckOnClick = True
+        Me.ToolStripButtonDashboard.Name = "ToolStripButtonDashboard"
+        Me.ToolStripButtonDashboard.Size = New System.Drawing.Size(81, 22)
+        Me.ToolStripButtonDashboard.Text = "Dashboard"
         '
-        'ToolbarSaveButton
+        'ToolStripButtonZones
         '
-        Me.ToolbarSaveButton.CheckOnClick = True
-        Me.ToolbarSaveButton.Name = "ToolStripButtonZones"
-        Me.ToolbarSaveButton.Size = New System.Drawing.Size(53, 22)
-        Me.ToolbarSaveButton.Text = "Zones"
+        Me.ToolStripButtonZones.CheckOnClick = True
+        Me.ToolStripButtonZones.Name = "ToolStripButtonZones"
+        Me.ToolStripButtonZones.Size = New System.Drawing.Size(53, 22)
+        Me.ToolStripButtonZones.Text = "Zones"
         '
-        'ToolbarDeleteButton
+        'ToolStripButtonSchedules
         '
-        Me.ToolbarDeleteButton.CheckOnClick = True
-        Me.ToolbarDeleteButton.Name = "ToolStripButtonSchedules"
-        Me.ToolbarDeleteButton.Size = New System.Drawing.Size(74, 22)
-        Me.ToolbarDeleteButton.Text = "Schedules"
+        Me.ToolStripButtonSchedules.CheckOnClick = True
+        Me.ToolStripButtonSchedules.Name = "ToolStripButtonSchedules"
+        Me.ToolStripButtonSchedules.Size = New System.Drawing.Size(74, 22)
+        Me.ToolStripButtonSchedules.Text = "Schedules"
         '
-        'ToolbarRefreshButton
+        'ToolStripButtonSensors
         '
-        Me.ToolbarRefreshButton.CheckOnClick = True
-        Me.ToolbarRefreshButton.Name = "ToolStripButtonSensors"
-        Me.ToolbarRefreshButton.Size = New System.Drawing.Size(95, 22)
-        Me.ToolbarRefreshButton.Text = "Sensors/Logs"
+        Me.ToolStripButtonSensors.CheckOnClick = True
+        Me.ToolStripButtonSensors.Name = "ToolStripButtonSensors"
+        Me.ToolStripButtonSensors.Size = New System.Drawing.Size(95, 22)
+        Me.ToolStripButtonSensors.Text = "Sensors/Logs"
         '
-        'ToolbarSeparator
+        'ToolStripSeparator1
         '
-        Me.ToolbarSeparator.Name = "ToolStripSeparator1"
-        Me.ToolbarSeparator.Size = New System.Drawing.Size(6, 25)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolbarHelpButton
+        'ToolStripButtonEmergencyStop
         '
-        Me.ToolbarHelpButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolbarHelpButton.Name = "ToolStripButtonEmergencyStop"
-        Me.ToolbarHelpButton.Size = New System.Drawing.Size(105, 22)
-        Me.ToolbarHelpButton.Text = "EMERGENCY STOP"
-        Me.ToolbarHelpButton.ForeColor = System.Drawing.Color.Red
-        Me.ToolbarHelpButton.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.ToolStripButtonEmergencyStop.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonEmergencyStop.Name = "ToolStripButtonEmergencyStop"
+        Me.ToolStripButtonEmergencyStop.Size = New System.Drawing.Size(105, 22)
+        Me.ToolStripButtonEmergencyStop.Text = "EMERGENCY STOP"
+        Me.ToolStripButtonEmergencyStop.ForeColor = System.Drawing.Color.Red
+        Me.ToolStripButtonEmergencyStop.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
         '
-        'MainTabs
+        'MainTabControl
         '
-        Me.MainTabs.Controls.Add(Me.PagesTab)
-        Me.MainTabs.Controls.Add(Me.SettingsTab)
-        Me.MainTabs.Controls.Add(Me.LogTab)
-        Me.MainTabs.Controls.Add(Me.AboutTab)
-        Me.MainTabs.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.MainTabs.Location = New System.Drawing.Point(0, 49)
-        Me.MainTabs.Name = "MainTabControl"
-        Me.MainTabs.SelectedIndex = 0
-        Me.MainTabs.Size = New System.Drawing.Size(1280, 629)
-        Me.MainTabs.TabIndex = 2
+        Me.MainTabControl.Controls.Add(Me.TabPageDashboard)
+        Me.MainTabControl.Controls.Add(Me.TabPageZones)
+        Me.MainTabControl.Controls.Add(Me.TabPageSchedules)
+        Me.MainTabControl.Controls.Add(Me.TabPageSensorsLogs)
+        Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MainTabControl.Location = New System.Drawing.Point(0, 49)
+        Me.MainTabControl.Name = "MainTabControl"
+        Me.MainTabControl.SelectedIndex = 0
+        Me.MainTabControl.Size = New System.Drawing.Size(1280, 629)
+        Me.MainTabControl.TabIndex = 2
         '
-        'PagesTab
+        'TabPageDashboard
         '
-        Me.PagesTab.Text = "System Dashboard"
-        Me.PagesTab.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPageDashboard.Text = "System Dashboard"
+        Me.TabPageDashboard.Padding = New System.Windows.Forms.Padding(3)
         '
-        'SettingsTab
+        'TabPageZones
         '
-        Me.SettingsTab.Text = "Irrigation Zones"
-        Me.SettingsTab.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPageZones.Text = "Irrigation Zones"
+        Me.TabPageZones.Padding = New System.Windows.Forms.Padding(3)
         '
-        'LogTab
+        'TabPageSchedules
         '
-        Me.LogTab.Text = "Watering Schedules"
-        Me.LogTab.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPageSchedules.Text = "Watering Schedules"
+        Me.TabPageSchedules.Padding = New System.Windows.Forms.Padding(3)
         '
-        'AboutTab
+        'TabPageSensorsLogs
         '
-        Me.AboutTab.Text = "Sensors & System Logs"
-        Me.AboutTab.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPageSensorsLogs.Text = "Sensors & System Logs"
+        Me.TabPageSensorsLogs.Padding = New System.Windows.Forms.Padding(3)
         '
-        'OuterSplitter
+        'DashboardSplitContainer
         '
-        Me.OuterSplitter.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.OuterSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
-        Me.OuterSplitter.SplitterDistance = 350
-        Me.OuterSplitter.SplitterWidth = 5
+        Me.DashboardSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DashboardSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.DashboardSplitContainer.SplitterDistance = 350
+        Me.DashboardSplitContainer.SplitterWidth = 5
         '
-        'PagesGroup
+        'GroupBoxSystemOverview
         '
-        Me.PagesGroup.Text = "System Overview"
-        Me.PagesGroup.Dock = System.Windows.Forms.DockStyle.Top
-        Me.PagesGroup.Height = 180
-        Me.PagesGroup.Padding = New System.Windows.Forms.Padding(10)
+        Me.GroupBoxSystemOverview.Text = "System Overview"
+        Me.GroupBoxSystemOverview.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBoxSystemOverview.Height = 180
+        Me.GroupBoxSystemOverview.Padding = New System.Windows.Forms.Padding(10)
         '
-        'PagesLabel
+        'LabelMasterStatusTitle
         '
-        Me.PagesLabel.Text = "Master System Status:"
-        Me.PagesLabel.Location = New System.Drawing.Point(15, 30)
-        Me.PagesLabel.AutoSize = True
+        Me.LabelMasterStatusTitle.Text = "Master System Status:"
+        Me.LabelMasterStatusTitle.Location = New System.Drawing.Point(15, 30)
+        Me.LabelMasterStatusTitle.AutoSize = True
         '
-        'TitleLabel
+        'LabelMasterStatusValue
         '
-        Me.TitleLabel.Text = "ONLINE"
-        Me.TitleLabel.ForeColor = System.Drawing.Color.Green
-        Me.TitleLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
-        Me.TitleLabel.Location = New System.Drawing.Point(150, 28)
+        Me.LabelMasterStatusValue.Text = "ONLINE"
+        Me.LabelMasterStatusValue.ForeColor = System.Drawing.Color.Green
+        Me.LabelMasterStatusValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.LabelMasterStatusValue.Location = New System.Drawing.Point(150, 28)
         '
-        'DescriptionLabel
+        'LabelActiveZoneCountTitle
         '
-        Me.DescriptionLabel.Text = "Active Zones:"
-        Me.DescriptionLabel.Location = New System.Drawing.Point(15, 70)
-        Me.DescriptionLabel.AutoSize = True
+        Me.LabelActiveZoneCountTitle.Text = "Active Zones:"
+        Me.LabelActiveZoneCountTitle.Location = New System.Drawing.Point(15, 70)
+        Me.LabelActiveZoneCountTitle.AutoSize = True
         '
-        'ListHeaderLabel
+        'LabelActiveZoneCountValue
         '
-        Me.ListHeaderLabel.Text = "0"
-        Me.ListHeaderLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
-        Me.ListHeaderLabel.Location = New System.Drawing.Point(150, 68)
+        Me.LabelActiveZoneCountValue.Text = "0"
+        Me.LabelActiveZoneCountValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.LabelActiveZoneCountValue.Location = New System.Drawing.Point(150, 68)
         '
-        'DetailLabel
+        'LabelWaterUsageTitle
         '
-        Me.DetailLabel.Text = "Est. Water Usage (Today):"
-        Me.DetailLabel.Location = New System.Drawing.Point(15, 110)
-        Me.DetailLabel.AutoSize = True
+        Me.LabelWaterUsageTitle.Text = "Est. Water Usage (Today):"
+        Me.LabelWaterUsageTitle.Location = New System.Drawing.Point(15, 110)
+        Me.LabelWaterUsageTitle.AutoSize = True
         '
-        'NotesLabel
+        'LabelWaterUsageValue
         '
-        Me.NotesLabel.Text = "0.0 Gallons"
-        Me.NotesLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
-        Me.NotesLabel.Location = New System.Drawing.Point(180, 108)
+        Me.LabelWaterUsageValue.Text = "0.0 Gallons"
+        Me.LabelWaterUsageValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
+        Me.LabelWaterUsageValue.Location = New System.Drawing.Point(180, 108)
         '
-        'DetailsGroup
+        'GroupBoxActiveValves
         '
-        Me.DetailsGroup.Text = "Currently Active Valves"
-        Me.DetailsGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxActiveValves.Text = "Currently Active Valves"
+        Me.GroupBoxActiveValves.Dock = System.Windows.Forms.DockStyle.Fill
         '
-        'PagesGrid
+        'DataGridViewActiveValves
         '
-        Me.PagesGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PagesGrid.ReadOnly = True
-        Me.PagesGrid.AllowUserToAddRows = False
-        Me.PagesGrid.AllowUserToDeleteRows = False
-        Me.PagesGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewActiveValves.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridViewActiveValves.ReadOnly = True
+        Me.DataGridViewActiveValves.AllowUserToAddRows = False
+        Me.DataGridViewActiveValves.AllowUserToDeleteRows = False
+        Me.DataGridViewActiveValves.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         '
-        'NotesGroup
+        'GroupBoxRecentActivity
         '
-        Me.NotesGroup.Text = "Recent System Activity (Last 50 Events)"
-        Me.NotesGroup.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.NotesGroup.Height = 250
+        Me.GroupBoxRecentActivity.Text = "Recent System Activity (Last 50 Events)"
+        Me.GroupBoxRecentActivity.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GroupBoxRecentActivity.Height = 250
         '
-        'NotesBox
+        'RichTextBoxRecentActivity
         '
-        Me.NotesBox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.NotesBox.ReadOnly = True
-        Me.NotesBox.BackColor = System.Drawing.Color.Black
-        Me.NotesBox.ForeColor = System.Drawing.Color.LimeGreen
-        Me.NotesBox.Font = New System.Drawing.Font("Consolas", 9.0!)
+        Me.RichTextBoxRecentActivity.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RichTextBoxRecentActivity.ReadOnly = True
+        Me.RichTextBoxRecentActivity.BackColor = System.Drawing.Color.Black
+        Me.RichTextBoxRecentActivity.ForeColor = System.Drawing.Color.LimeGreen
+        Me.RichTextBoxRecentActivity.Font = New System.Drawing.Font("Consolas", 9.0!)
         '
-        'InnerSplitter
+        'ZonesSplitContainer
         '
-        Me.InnerSplitter.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.InnerSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
-        Me.InnerSplitter.SplitterDistance = 800
+        Me.ZonesSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ZonesSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.ZonesSplitContainer.SplitterDistance = 800
         '
-        'GridGroup
+        'GroupBoxZoneList
         '
-        Me.GridGroup.Text = "Configured Irrigation Zones"
-        Me.GridGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxZoneList.Text = "Configured Irrigation Zones"
+        Me.GroupBoxZoneList.Dock = System.Windows.Forms.DockStyle.Fill
         '
-        'SelectedPagesGrid
+        'DataGridViewZoneList
         '
-        Me.SelectedPagesGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SelectedPagesGrid.ReadOnly = True
-        Me.SelectedPagesGrid.AllowUserToAddRows = False
-        Me.SelectedPagesGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.SelectedPagesGrid.MultiSelect = False
+        Me.DataGridViewZoneList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridViewZoneList.ReadOnly = True
+        Me.DataGridViewZoneList.AllowUserToAddRows = False
+        Me.DataGridViewZoneList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewZoneList.MultiSelect = False
         '
-        'EditGroup
+        'GroupBoxZoneConfiguration
         '
-        Me.EditGroup.Text = "Zone Configuration"
-        Me.EditGroup.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.EditGroup.Padding = New System.Windows.Forms.Padding(10)
+        Me.GroupBoxZoneConfiguration.Text = "Zone Configuration"
+        Me.GroupBoxZoneConfiguration.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxZoneConfiguration.Padding = New System.Windows.Forms.Padding(10)
         '
-        'NameLabel
+        'LabelZoneId
         '
-        Me.NameLabel.Text = "Zone ID:"
-        Me.NameLabel.Location = New System.Drawing.Point(15, 30)
+        Me.LabelZoneId.Text = "Zone ID:"
+        Me.LabelZoneId.Location = New System.Drawing.Point(15, 30)
         '
-        'NameTextBox
+        'TextBoxZoneId
         '
-        Me.NameTextBox.Location = New System.Drawing.Point(120, 27)
-        Me.NameTextBox.Width = 150
-        Me.NameTextBox.ReadOnly = True
-        Me.NameTextBox.BackColor = System.Drawing.Color.LightGray
+        Me.TextBoxZoneId.Location = New System.Drawing.Point(120, 27)
+        Me.TextBoxZoneId.Width = 150
+        Me.TextBoxZoneId.ReadOnly = True
+        Me.TextBoxZoneId.BackColor = System.Drawing.Color.LightGray
         '
-        'SizeLabel
+        'LabelZoneName
         '
-        Me.SizeLabel.Text = "Zone Name:"
-        Me.SizeLabel.Location = New System.Drawing.Point(15, 70)
+        Me.LabelZoneName.Text = "Zone Name:"
+        Me.LabelZoneName.Location = New System.Drawing.Point(15, 70)
         '
-        'SizeTextBox
+        'TextBoxZoneName
         '
-        Me.SizeTextBox.Location = New System.Drawing.Point(120, 67)
-        Me.SizeTextBox.Width = 250
+        Me.TextBoxZoneName.Location = New System.Drawing.Point(120, 67)
+        Me.TextBoxZoneName.Width = 250
         '
-        'PathLabel
+        'LabelZoneHardwarePin
         '
-        Me.PathLabel.Text = "Hardware Pin / Port:"
-        Me.PathLabel.Location = New System.Drawing.Point(15, 110)
+        Me.LabelZoneHardwarePin.Text = "Hardware Pin / Port:"
+        Me.LabelZoneHardwarePin.Location = New System.Drawing.Point(15, 110)
         '
-        'IntervalUpDown
+        'NumericUpDownZonePin
         '
-        Me.IntervalUpDown.Location = New System.Drawing.Point(150, 108)
-        Me.IntervalUpDown.Width = 80
-        Me.IntervalUpDown.Maximum = New System.Decimal(New Integer() {255, 0, 0, 0})
-        Me.IntervalUpDown.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
+        Me.NumericUpDownZonePin.Location = New System.Drawing.Point(150, 108)
+        Me.NumericUpDownZonePin.Width = 80
+        Me.NumericUpDownZonePin.Maximum = New System.Decimal(New Integer() {255, 0, 0, 0})
+        Me.NumericUpDownZonePin.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
         '
-        'IntervalLabel
+        'LabelZoneType
         '
-        Me.IntervalLabel.Text = "Zone Type:"
-        Me.IntervalLabel.Location = New System.Drawing.Point(15, 150)
+        Me.LabelZoneType.Text = "Zone Type:"
+        Me.LabelZoneType.Location = New System.Drawing.Point(15, 150)
         '
-        'CategoryComboBox
+        'ComboBoxZoneType
         '
-        Me.CategoryComboBox.Location = New System.Drawing.Point(120, 147)
-        Me.CategoryComboBox.Width = 150
-        Me.CategoryComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.CategoryComboBox.Items.AddRange(New Object() {"Standard Lawn", "Drip Irrigation", "Sprinkler Head", "Flower Bed", "Vegetable Garden"})
+        Me.ComboBoxZoneType.Location = New System.Drawing.Point(120, 147)
+        Me.ComboBoxZoneType.Width = 150
+        Me.ComboBoxZoneType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxZoneType.Items.AddRange(New Object() {"Standard Lawn", "Drip Irrigation", "Sprinkler Head", "Flower Bed", "Vegetable Garden"})
         '
-        'CategoryLabel
+        'LabelZoneMaxFlowRate
         '
-        Me.CategoryLabel.Text = "Max Flow Rate (GPM):"
-        Me.CategoryLabel.Location = New System.Drawing.Point(15, 190)
+        Me.LabelZoneMaxFlowRate.Text = "Max Flow Rate (GPM):"
+        Me.LabelZoneMaxFlowRate.Location = New System.Drawing.Point(15, 190)
         '
-        'CountUpDown
+        'NumericUpDownZoneMaxFlow
         '
-        Me.CountUpDown.Location = New System.Drawing.Point(150, 188)
-        Me.CountUpDown.Width = 80
-        Me.CountUpDown.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
-        Me.CountUpDown.DecimalPlaces = 1
-        Me.CountUpDown.Increment = New System.Decimal(New Integer() {5, 0, 0, 65536})
+        Me.NumericUpDownZoneMaxFlow.Location = New System.Drawing.Point(150, 188)
+        Me.NumericUpDownZoneMaxFlow.Width = 80
+        Me.NumericUpDownZoneMaxFlow.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
+        Me.NumericUpDownZoneMaxFlow.DecimalPlaces = 1
+        Me.NumericUpDownZoneMaxFlow.Increment = New System.Decimal(New Integer() {5, 0, 0, 65536})
         '
-        'ApplyButton
+        'ButtonZoneAdd
         '
-        Me.ApplyButton.Text = "Add New Zone"
-        Me.ApplyButton.Location = New System.Drawing.Point(15, 250)
-        Me.ApplyButton.Width = 120
+        Me.ButtonZoneAdd.Text = "Add New Zone"
+        Me.ButtonZoneAdd.Location = New System.Drawing.Point(15, 250)
+        Me.ButtonZoneAdd.Width = 120
         '
-        'CancelButton
+        'ButtonZoneUpdate
         '
-        Me.CancelButton.Text = "Update Zone"
-        Me.CancelButton.Location = New System.Drawing.Point(145, 250)
-        Me.CancelButton.Width = 120
+        Me.ButtonZoneUpdate.Text = "Update Zone"
+        Me.ButtonZoneUpdate.Location = New System.Drawing.Point(145, 250)
+        Me.ButtonZoneUpdate.Width = 120
         '
-        'ResetButton
+        'ButtonZoneDelete
         '
-        Me.ResetButton.Text = "Delete Zone"
-        Me.ResetButton.Location = New System.Drawing.Point(275, 250)
-        Me.ResetButton.Width = 120
-        Me.ResetButton.ForeColor = System.Drawing.Color.Red
+        Me.ButtonZoneDelete.Text = "Delete Zone"
+        Me.ButtonZoneDelete.Location = New System.Drawing.Point(275, 250)
+        Me.ButtonZoneDelete.Width = 120
+        Me.ButtonZoneDelete.ForeColor = System.Drawing.Color.Red
         '
-        'SearchButton
+        'ButtonZoneClearForm
         '
-        Me.SearchButton.Text = "Clear Form"
-        Me.SearchButton.Location = New System.Drawing.Point(15, 290)
-        Me.SearchButton.Width = 120
+        Me.ButtonZoneClearForm.Text = "Clear Form"
+        Me.ButtonZoneClearForm.Location = New System.Drawing.Point(15, 290)
+        Me.ButtonZoneClearForm.Width = 120
         '
-        'ContentSplitter
+        'SchedulesSplitContainer
         '
-        Me.ContentSplitter.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ContentSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
-        Me.ContentSplitter.SplitterDistance = 800
+        Me.SchedulesSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SchedulesSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.SchedulesSplitContainer.SplitterDistance = 800
         '
-        'SearchGroup
+        'GroupBoxScheduleList
         '
-        Me.SearchGroup.Text = "Active Watering Schedules"
-        Me.SearchGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxScheduleList.Text = "Active Watering Schedules"
+        Me.GroupBoxScheduleList.Dock = System.Windows.Forms.DockStyle.Fill
         '
-        'ResultsGrid
+        'DataGridViewScheduleList
         '
-        Me.ResultsGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ResultsGrid.ReadOnly = True
-        Me.ResultsGrid.AllowUserToAddRows = False
-        Me.ResultsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ResultsGrid.MultiSelect = False
+        Me.DataGridViewScheduleList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridViewScheduleList.ReadOnly = True
+        Me.DataGridViewScheduleList.AllowUserToAddRows = False
+        Me.DataGridViewScheduleList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewScheduleList.MultiSelect = False
         '
-        'ResultsGroup
+        'GroupBoxScheduleConfiguration
         '
-        Me.ResultsGroup.Text = "Schedule Configuration"
-        Me.ResultsGroup.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ResultsGroup.Padding = New System.Windows.Forms.Padding(10)
+        Me.GroupBoxScheduleConfiguration.Text = "Schedule Configuration"
+        Me.GroupBoxScheduleConfiguration.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxScheduleConfiguration.Padding = New System.Windows.Forms.Padding(10)
         '
-        'ResultsLabel
+        'LabelScheduleId
         '
-        Me.ResultsLabel.Text = "Schedule ID:"
-        Me.ResultsLabel.Location = New System.Drawing.Point(15, 30)
+        Me.LabelScheduleId.Text = "Schedule ID:"
+        Me.LabelScheduleId.Location = New System.Drawing.Point(15, 30)
         '
-        'SearchTextBox
+        'TextBoxScheduleId
         '
-        Me.SearchTextBox.Location = New System.Drawing.Point(120, 27)
-        Me.SearchTextBox.Width = 150
-        Me.SearchTextBox.ReadOnly = True
-        Me.SearchTextBox.BackColor = System.Drawing.Color.LightGray
+        Me.TextBoxScheduleId.Location = New System.Drawing.Point(120, 27)
+        Me.TextBoxScheduleId.Width = 150
+        Me.TextBoxScheduleId.ReadOnly = True
+        Me.TextBoxScheduleId.BackColor = System.Drawing.Color.LightGray
         '
-        'SearchLabel
+        'LabelScheduleName
         '
-        Me.SearchLabel.Text = "Schedule Name:"
-        Me.SearchLabel.Location = New System.Drawing.Point(15, 70)
+        Me.LabelScheduleName.Text = "Schedule Name:"
+        Me.LabelScheduleName.Location = New System.Drawing.Point(15, 70)
         '
-        'FilterTextBox
+        'TextBoxScheduleName
         '
-        Me.FilterTextBox.Location = New System.Drawing.Point(120, 67)
-        Me.FilterTextBox.Width = 250
+        Me.TextBoxScheduleName.Location = New System.Drawing.Point(120, 67)
+        Me.TextBoxScheduleName.Width = 250
         '
-        'FilterLabel
+        'LabelScheduleAssignedZone
         '
-        Me.FilterLabel.Text = "Assigned Zone:"
-        Me.FilterLabel.Location = New System.Drawing.Point(15, 110)
+        Me.LabelScheduleAssignedZone.Text = "Assigned Zone:"
+        Me.LabelScheduleAssignedZone.Location = New System.Drawing.Point(15, 110)
         '
-        'ScheduleZoneComboBox
+        'ComboBoxScheduleZone
         '
-        Me.ScheduleZoneComboBox.Location = New System.Drawing.Point(120, 107)
-        Me.ScheduleZoneComboBox.Width = 200
-        Me.ScheduleZoneComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxScheduleZone.Location = New System.Drawing.Point(120, 107)
+        Me.ComboBoxScheduleZone.Width = 200
+        Me.ComboBoxScheduleZone.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
-        'ScheduleStartTimeLabel
+        'LabelScheduleStartTime
         '
-        Me.ScheduleStartTimeLabel.Text = "Start Time:"
-        Me.ScheduleStartTimeLabel.Location = New System.Drawing.Point(15, 150)
+        Me.LabelScheduleStartTime.Text = "Start Time:"
+        Me.LabelScheduleStartTime.Location = New System.Drawing.Point(15, 150)
         '
-        'ScheduleStartTimePicker
+        'DateTimePickerScheduleStart
         '
-        Me.ScheduleStartTimePicker.Location = New System.Drawing.Point(120, 147)
-        Me.ScheduleStartTimePicker.Width = 150
-        Me.ScheduleStartTimePicker.Format = System.Windows.Forms.DateTimePickerFormat.Time
-        Me.ScheduleStartTimePicker.ShowUpDown = True
+        Me.DateTimePickerScheduleStart.Location = New System.Drawing.Point(120, 147)
+        Me.DateTimePickerScheduleStart.Width = 150
+        Me.DateTimePickerScheduleStart.Format = System.Windows.Forms.DateTimePickerFormat.Time
+        Me.DateTimePickerScheduleStart.ShowUpDown = True
         '
-        'ScheduleDurationLabel
+        'LabelScheduleDuration
         '
-        Me.ScheduleDurationLabel.Text = "Duration (Minutes):"
-        Me.ScheduleDurationLabel.Location = New System.Drawing.Point(15, 190)
+        Me.LabelScheduleDuration.Text = "Duration (Minutes):"
+        Me.LabelScheduleDuration.Location = New System.Drawing.Point(15, 190)
         '
-        'ScheduleDurationUpDown
+        'NumericUpDownScheduleDuration
         '
-        Me.ScheduleDurationUpDown.Location = New System.Drawing.Point(150, 188)
-        Me.ScheduleDurationUpDown.Width = 80
-        Me.ScheduleDurationUpDown.Maximum = New System.Decimal(New Integer() {240, 0, 0, 0})
-        Me.ScheduleDurationUpDown.Minimum = New System.Decimal(New Integer() {1, 0, 0, 0})
+        Me.NumericUpDownScheduleDuration.Location = New System.Drawing.Point(150, 188)
+        Me.NumericUpDownScheduleDuration.Width = 80
+        Me.NumericUpDownScheduleDuration.Maximum = New System.Decimal(New Integer() {240, 0, 0, 0})
+        Me.NumericUpDownScheduleDuration.Minimum = New System.Decimal(New Integer() {1, 0, 0, 0})
         '
-        'ScheduleDaysLabel
+        'LabelScheduleDays
         '
-        Me.ScheduleDaysLabel.Text = "Active Days:"
-        Me.ScheduleDaysLabel.Location = New System.Drawing.Point(15, 230)
+        Me.LabelScheduleDays.Text = "Active Days:"
+        Me.LabelScheduleDays.Location = New System.Drawing.Point(15, 230)
         '
-        'ScheduleDaysList
+        'CheckedListBoxScheduleDays
         '
-        Me.ScheduleDaysList.Location = New System.Drawing.Point(120, 230)
-        Me.ScheduleDaysList.Width = 200
-        Me.ScheduleDaysList.Height = 100
-        Me.ScheduleDaysList.Items.AddRange(New Object() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"})
-        Me.ScheduleDaysList.CheckOnClick = True
+        Me.CheckedListBoxScheduleDays.Location = New System.Drawing.Point(120, 230)
+        Me.CheckedListBoxScheduleDays.Width = 200
+        Me.CheckedListBoxScheduleDays.Height = 100
+        Me.CheckedListBoxScheduleDays.Items.AddRange(New Object() {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday", "Saturday", "Sunday"})
+        Me.CheckedListBoxScheduleDays.CheckOnClick = True
         '
-        'ScheduleEnabledCheckBox
+        'CheckBoxScheduleEnabled
         '
-        Me.ScheduleEnabledCheckBox.Text = "Enable Schedule"
-        Me.ScheduleEnabledCheckBox.Location = New System.Drawing.Point(120, 340)
-        Me.ScheduleEnabledCheckBox.AutoSize = True
-        Me.ScheduleEnabledCheckBox.Checked = True
+        Me.CheckBoxScheduleEnabled.Text = "Enable Schedule"
+        Me.CheckBoxScheduleEnabled.Location = New System.Drawing.Point(120, 340)
+        Me.CheckBoxScheduleEnabled.AutoSize = True
+        Me.CheckBoxScheduleEnabled.Checked = True
         '
-        'AddScheduleButton
+        'ButtonScheduleAdd
         '
-        Me.AddScheduleButton.Text = "Add Schedule"
-        Me.AddScheduleButton.Location = New System.Drawing.Point(15, 380)
-        Me.AddScheduleButton.Width = 120
+        Me.ButtonScheduleAdd.Text = "Add Schedule"
+        Me.ButtonScheduleAdd.Location = New System.Drawing.Point(15, 380)
+        Me.ButtonScheduleAdd.Width = 120
         '
-        'UpdateScheduleButton
+        'ButtonScheduleUpdate
         '
-        Me.UpdateScheduleButton.Text = "Update Schedule"
-        Me.UpdateScheduleButton.Location = New System.Drawing.Point(145, 380)
-        Me.UpdateScheduleButton.Width = 120
+        Me.ButtonScheduleUpdate.Text = "Update Schedule"
+        Me.ButtonScheduleUpdate.Location = New System.Drawing.Point(145, 380)
+        Me.ButtonScheduleUpdate.Width = 120
         '
-        'DeleteScheduleButton
+        'ButtonScheduleDelete
         '
-        Me.DeleteScheduleButton.Text = "Delete Schedule"
-        Me.DeleteScheduleButton.Location = New System.Drawing.Point(275, 380)
-        Me.DeleteScheduleButton.Width = 120
-        Me.DeleteScheduleButton.ForeColor = System.Drawing.Color.Red
+        Me.ButtonScheduleDelete.Text = "Delete Schedule"
+        Me.ButtonScheduleDelete.Location = New System.Drawing.Point(275, 380)
+        Me.ButtonScheduleDelete.Width = 120
+        Me.ButtonScheduleDelete.ForeColor = System.Drawing.Color.Red
         '
-        'SensorsLogsSplitter
+        'SensorsLogsSplitContainer
         '
-        Me.SensorsLogsSplitter.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SensorsLogsSplitter.Orientation = System.Windows.Forms.Orientation.Horizontal
-        Me.SensorsLogsSplitter.SplitterDistance = 350
+        Me.SensorsLogsSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SensorsLogsSplitContainer.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.SensorsLogsSplitContainer.SplitterDistance = 350
         '
-        'SensorConfigSplitter
+        'SensorsTopSplitContainer
         '
-        Me.SensorConfigSplitter.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SensorConfigSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
-        Me.SensorConfigSplitter.SplitterDistance = 600
+        Me.SensorsTopSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SensorsTopSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.SensorsTopSplitContainer.SplitterDistance = 600
         '
-        'SensorsGroup
+        'GroupBoxSensorList
         '
-        Me.SensorsGroup.Text = "Soil Moisture Sensors"
-        Me.SensorsGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxSensorList.Text = "Soil Moisture Sensors"
+        Me.GroupBoxSensorList.Dock = System.Windows.Forms.DockStyle.Fill
         '
-        'SensorsGrid
+        'DataGridViewSensorList
         '
-        Me.SensorsGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SensorsGrid.ReadOnly = True
-        Me.SensorsGrid.AllowUserToAddRows = False
-        Me.SensorsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.SensorsGrid.MultiSelect = False
+        Me.DataGridViewSensorList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridViewSensorList.ReadOnly = True
+        Me.DataGridViewSensorList.AllowUserToAddRows = False
+        Me.DataGridViewSensorList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewSensorList.MultiSelect = False
         '
-        'ThresholdGroup
+        'GroupBoxSensorThresholds
         '
-        Me.ThresholdGroup.Text = "Moisture Threshold Configuration"
-        Me.ThresholdGroup.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ThresholdGroup.Padding = New System.Windows.Forms.Padding(10)
+        Me.GroupBoxSensorThresholds.Text = "Moisture Threshold Configuration"
+        Me.GroupBoxSensorThresholds.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxSensorThresholds.Padding = New System.Windows.Forms.Padding(10)
         '
-        'SensorZoneLabel
+        'LabelSensorAssignedZone
         '
-        Me.SensorZoneLabel.Text = "Associated Zone:"
-        Me.SensorZoneLabel.Location = New System.Drawing.Point(15, 30)
+        Me.LabelSensorAssignedZone.Text = "Associated Zone:"
+        Me.LabelSensorAssignedZone.Location = New System.Drawing.Point(15, 30)
         '
-        'SensorZoneComboBox
+        'ComboBoxSensorZone
         '
-        Me.SensorZoneComboBox.Location = New System.Drawing.Point(150, 27)
-        Me.SensorZoneComboBox.Width = 200
-        Me.SensorZoneComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxSensorZone.Location = New System.Drawing.Point(150, 27)
+        Me.ComboBoxSensorZone.Width = 200
+        Me.ComboBoxSensorZone.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
-        'MinMoistureLabel
+        'LabelSensorMinMoisture
         '
-        Me.MinMoistureLabel.Text = "Minimum Moisture (%):"
-        Me.MinMoistureLabel.Location = New System.Drawing.Point(15, 70)
+        Me.LabelSensorMinMoisture.Text = "Minimum Moisture (%):"
+        Me.LabelSensorMinMoisture.Location = New System.Drawing.Point(15, 70)
         '
-        'MinMoistureUpDown
+        'NumericUpDownSensorMinMoisture
         '
-        Me.MinMoistureUpDown.Location = New System.Drawing.Point(180, 68)
-        Me.MinMoistureUpDown.Width = 80
-        Me.MinMoistureUpDown.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
-        Me.MinMoistureUpDown.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
-        Me.MinMoistureUpDown.Value = New System.Decimal(New Integer() {30, 0, 0, 0})
+        Me.NumericUpDownSensorMinMoisture.Location = New System.Drawing.Point(180, 68)
+        Me.NumericUpDownSensorMinMoisture.Width = 80
+        Me.NumericUpDownSensorMinMoisture.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
+        Me.NumericUpDownSensorMinMoisture.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
+        Me.NumericUpDownSensorMinMoisture.Value = New System.Decimal(New Integer() {30, 0, 0, 0})
         '
-        'MaxMoistureLabel
+        'LabelSensorMaxMoisture
         '
-        Me.MaxMoistureLabel.Text = "Maximum Moisture (%):"
-        Me.MaxMoistureLabel.Location = New System.Drawing.Point(15, 110)
+        Me.LabelSensorMaxMoisture.Text = "Maximum Moisture (%):"
+        Me.LabelSensorMaxMoisture.Location = New System.Drawing.Point(15, 110)
         '
-        'MaxMoistureUpDown
+        'NumericUpDownSensorMaxMoisture
         '
-        Me.MaxMoistureUpDown.Location = New System.Drawing.Point(180, 108)
-        Me.MaxMoistureUpDown.Width = 80
-        Me.MaxMoistureUpDown.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
-        Me.MaxMoistureUpDown.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
-        Me.MaxMoistureUpDown.Value = New System.Decimal(New Integer() {80, 0, 0, 0})
+        Me.NumericUpDownSensorMaxMoisture.Location = New System.Drawing.Point(180, 108)
+        Me.NumericUpDownSensorMaxMoisture.Width = 80
+        Me.NumericUpDownSensorMaxMoisture.Maximum = New System.Decimal(New Integer() {100, 0, 0, 0})
+        Me.NumericUpDownSensorMaxMoisture.Minimum = New System.Decimal(New Integer() {0, 0, 0, 0})
+        Me.NumericUpDownSensorMaxMoisture.Value = New System.Decimal(New Integer() {80, 0, 0, 0})
         '
-        'UpdateThresholdsButton
+        'ButtonSensorUpdateThresholds
         '
-        Me.UpdateThresholdsButton.Text = "Update Thresholds"
-        Me.UpdateThresholdsButton.Location = New System.Drawing.Point(15, 160)
-        Me.UpdateThresholdsButton.Width = 150
+        Me.ButtonSensorUpdateThresholds.Text = "Update Thresholds"
+        Me.ButtonSensorUpdateThresholds.Location = New System.Drawing.Point(15, 160)
+        Me.ButtonSensorUpdateThresholds.Width = 150
         '
-        'LogsGroup
+        'GroupBoxSystemLogs
         '
-        Me.LogsGroup.Text = "System Event Logs"
-        Me.LogsGroup.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupBoxSystemLogs.Text = "System Event Logs"
+        Me.GroupBoxSystemLogs.Dock = System.Windows.Forms.DockStyle.Fill
         '
-        'LogsGrid
+        'DataGridViewSystemLogs
         '
-        Me.LogsGrid.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LogsGrid.ReadOnly = True
-        Me.LogsGrid.AllowUserToAddRows = False
-        Me.LogsGrid.AllowUserToDeleteRows = False
-        Me.LogsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DataGridViewSystemLogs.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DataGridViewSystemLogs.ReadOnly = True
+        Me.DataGridViewSystemLogs.AllowUserToAddRows = False
+        Me.DataGridViewSystemLogs.AllowUserToDeleteRows = False
+        Me.DataGridViewSystemLogs.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         '
-        'ClearLogsButton
+        'ButtonLogClear
         '
-        Me.ClearLogsButton.Text = "Clear Logs"
-        Me.ClearLogsButton.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.ClearLogsButton.Height = 30
+        Me.ButtonLogClear.Text = "Clear Logs"
+        Me.ButtonLogClear.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ButtonLogClear.Height = 30
         '
-        'ExportLogsButton
+        'ButtonLogExport
         '
-        Me.ExportLogsButton.Text = "Export to CSV"
-        Me.ExportLogsButton.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.ExportLogsButton.Height = 30
+        Me.ButtonLogExport.Text = "Export to CSV"
+        Me.ButtonLogExport.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ButtonLogExport.Height = 30
         '
-        'StatusBar
+        'MainStatusStrip
         '
-        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusMessageLabel, Me.StatusTimeLabel, Me.StatusCountLabel, Me.StatusProgressBar})
-        Me.StatusBar.Location = New System.Drawing.Point(0, 678)
-        Me.StatusBar.Name = "MainStatusStrip"
-        Me.StatusBar.Size = New System.Drawing.Size(1280, 22)
-        Me.StatusBar.TabIndex = 3
+        Me.MainStatusStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabelSystemTime, Me.StatusLabelSystemStatus, Me.StatusLabelActiveZones, Me.StatusProgressBar})
+        Me.MainStatusStrip.Location = New System.Drawing.Point(0, 678)
+        Me.MainStatusStrip.Name = "MainStatusStrip"
+        Me.MainStatusStrip.Size = New System.Drawing.Size(1280, 22)
+        Me.MainStatusStrip.TabIndex = 3
         '
-        'StatusMessageLabel
+        'StatusLabelSystemTime
         '
-        Me.StatusMessageLabel.Name = "StatusLabelSystemTime"
-        Me.StatusMessageLabel.Size = New System.Drawing.Size(100, 17)
-        Me.StatusMessageLabel.Text = "System Time: --:--:--"
-        Me.StatusMessageLabel.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
+        Me.StatusLabelSystemTime.Name = "StatusLabelSystemTime"
+        Me.StatusLabelSystemTime.Size = New System.Drawing.Size(100, 17)
+        Me.StatusLabelSystemTime.Text = "System Time: --:--:--"
+        Me.StatusLabelSystemTime.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
         '
-        'StatusTimeLabel
+        'StatusLabelSystemStatus
         '
-        Me.StatusTimeLabel.Name = "StatusLabelSystemStatus"
-        Me.StatusTimeLabel.Size = New System.Drawing.Size(100, 17)
-        Me.StatusTimeLabel.Text = "Status: Initializing"
-        Me.StatusTimeLabel.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
+        Me.StatusLabelSystemStatus.Name = "StatusLabelSystemStatus"
+        Me.StatusLabelSystemStatus.Size = New System.Drawing.Size(100, 17)
+        Me.StatusLabelSystemStatus.Text = "Status: Initializing"
+        Me.StatusLabelSystemStatus.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
         '
-        'StatusCountLabel
+        'StatusLabelActiveZones
         '
-        Me.StatusCountLabel.Name = "StatusLabelActiveZones"
-        Me.StatusCountLabel.Size = New System.Drawing.Size(100, 17)
-        Me.StatusCountLabel.Text = "Active Valves: 0"
-        Me.StatusCountLabel.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
+        Me.StatusLabelActiveZones.Name = "StatusLabelActiveZones"
+        Me.StatusLabelActiveZones.Size = New System.Drawing.Size(100, 17)
+        Me.StatusLabelActiveZones.Text = "Active Valves: 0"
+        Me.StatusLabelActiveZones.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.Right
         '
         'StatusProgressBar
         '
@@ -755,81 +755,81 @@ Partial Class MainForm
         Me.StatusProgressBar.MarqueeAnimationSpeed = 2000
         Me.StatusProgressBar.Visible = False
         '
-        'ClockTimer
+        'TimerSystemClock
         '
-        Me.ClockTimer.Interval = 1000
+        Me.TimerSystemClock.Interval = 1000
         '
-        'SensorTimer
+        'TimerSensorPoller
         '
-        Me.SensorTimer.Interval = 60000
+        Me.TimerSensorPoller.Interval = 60000
         '
-        'ValveTimer
+        'TimerScheduleEngine
         '
-        Me.ValveTimer.Interval = 5000
+        Me.TimerScheduleEngine.Interval = 5000
         '
         'MainForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1280, 700)
-        Me.Controls.Add(Me.MainTabs)
+        Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(Me.MainToolStrip)
-        Me.Controls.Add(Me.MainMenu)
-        Me.Controls.Add(Me.StatusBar)
-        Me.MainMenu.PerformLayout()
+        Me.Controls.Add(Me.MainMenuStrip)
+        Me.Controls.Add(Me.MainStatusStrip)
+        Me.MainMenuStrip.PerformLayout()
         Me.MainToolStrip.PerformLayout()
-        Me.StatusBar.PerformLayout()
-        Me.MainTabs.ResumeLayout(False)
-        Me.PagesTab.ResumeLayout(False)
-        Me.SettingsTab.ResumeLayout(False)
-        Me.LogTab.ResumeLayout(False)
-        Me.AboutTab.ResumeLayout(False)
-        Me.OuterSplitter.Panel1.ResumeLayout(False)
-        Me.OuterSplitter.Panel2.ResumeLayout(False)
-        CType(Me.OuterSplitter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.OuterSplitter.ResumeLayout(False)
-        Me.PagesGroup.ResumeLayout(False)
-        Me.PagesGroup.PerformLayout()
-        Me.DetailsGroup.ResumeLayout(False)
-        CType(Me.PagesGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.NotesGroup.ResumeLayout(False)
-        Me.InnerSplitter.Panel1.ResumeLayout(False)
-        Me.InnerSplitter.Panel2.ResumeLayout(False)
-        CType(Me.InnerSplitter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.InnerSplitter.ResumeLayout(False)
-        Me.GridGroup.ResumeLayout(False)
-        CType(Me.SelectedPagesGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.EditGroup.ResumeLayout(False)
-        Me.EditGroup.PerformLayout()
-        CType(Me.IntervalUpDown, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.CountUpDown, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ContentSplitter.Panel1.ResumeLayout(False)
-        Me.ContentSplitter.Panel2.ResumeLayout(False)
-        CType(Me.ContentSplitter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ContentSplitter.ResumeLayout(False)
-        Me.SearchGroup.ResumeLayout(False)
-        CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ResultsGroup.ResumeLayout(False)
-        Me.ResultsGroup.PerformLayout()
-        CType(Me.ScheduleDurationUpDown, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.SensorsLogsSplitter.Panel1.ResumeLayout(False)
-        Me.SensorsLogsSplitter.Panel2.ResumeLayout(False)
-        CType(Me.SensorsLogsSplitter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.SensorsLogsSplitter.ResumeLayout(False)
-        Me.SensorConfigSplitter.Panel1.ResumeLayout(False)
-        Me.SensorConfigSplitter.Panel2.ResumeLayout(False)
-        CType(Me.SensorConfigSplitter, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.SensorConfigSplitter.ResumeLayout(False)
-        Me.SensorsGroup.ResumeLayout(False)
-        CType(Me.SensorsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ThresholdGroup.ResumeLayout(False)
-        Me.ThresholdGroup.PerformLayout()
-        CType(Me.MinMoistureUpDown, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.MaxMoistureUpDown, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.LogsGroup.ResumeLayout(False)
-        CType(Me.LogsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.StatusBar.ResumeLayout(False)
-        Me.StatusBar.PerformLayout()
+        Me.MainStatusStrip.PerformLayout()
+        Me.MainTabControl.ResumeLayout(False)
+        Me.TabPageDashboard.ResumeLayout(False)
+        Me.TabPageZones.ResumeLayout(False)
+        Me.TabPageSchedules.ResumeLayout(False)
+        Me.TabPageSensorsLogs.ResumeLayout(False)
+        Me.DashboardSplitContainer.Panel1.ResumeLayout(False)
+        Me.DashboardSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.DashboardSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.DashboardSplitContainer.ResumeLayout(False)
+        Me.GroupBoxSystemOverview.ResumeLayout(False)
+        Me.GroupBoxSystemOverview.PerformLayout()
+        Me.GroupBoxActiveValves.ResumeLayout(False)
+        CType(Me.DataGridViewActiveValves, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxRecentActivity.ResumeLayout(False)
+        Me.ZonesSplitContainer.Panel1.ResumeLayout(False)
+        Me.ZonesSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.ZonesSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ZonesSplitContainer.ResumeLayout(False)
+        Me.GroupBoxZoneList.ResumeLayout(False)
+        CType(Me.DataGridViewZoneList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxZoneConfiguration.ResumeLayout(False)
+        Me.GroupBoxZoneConfiguration.PerformLayout()
+        CType(Me.NumericUpDownZonePin, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDownZoneMaxFlow, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SchedulesSplitContainer.Panel1.ResumeLayout(False)
+        Me.SchedulesSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.SchedulesSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SchedulesSplitContainer.ResumeLayout(False)
+        Me.GroupBoxScheduleList.ResumeLayout(False)
+        CType(Me.DataGridViewScheduleList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxScheduleConfiguration.ResumeLayout(False)
+        Me.GroupBoxScheduleConfiguration.PerformLayout()
+        CType(Me.NumericUpDownScheduleDuration, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SensorsLogsSplitContainer.Panel1.ResumeLayout(False)
+        Me.SensorsLogsSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.SensorsLogsSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SensorsLogsSplitContainer.ResumeLayout(False)
+        Me.SensorsTopSplitContainer.Panel1.ResumeLayout(False)
+        Me.SensorsTopSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.SensorsTopSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SensorsTopSplitContainer.ResumeLayout(False)
+        Me.GroupBoxSensorList.ResumeLayout(False)
+        CType(Me.DataGridViewSensorList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxSensorThresholds.ResumeLayout(False)
+        Me.GroupBoxSensorThresholds.PerformLayout()
+        CType(Me.NumericUpDownSensorMinMoisture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NumericUpDownSensorMaxMoisture, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBoxSystemLogs.ResumeLayout(False)
+        CType(Me.DataGridViewSystemLogs, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainStatusStrip.ResumeLayout(False)
+        Me.MainStatusStrip.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
