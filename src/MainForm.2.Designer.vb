@@ -293,33 +293,47 @@ Partial Class MainForm
         '
         'TabPageDashboard
         '
+        Me.TabPageDashboard.Controls.Add(Me.DashboardSplitContainer)
         Me.TabPageDashboard.Text = "System Dashboard"
         Me.TabPageDashboard.Padding = New System.Windows.Forms.Padding(3)
         '
         'TabPageZones
         '
+        Me.TabPageZones.Controls.Add(Me.ZonesSplitContainer)
         Me.TabPageZones.Text = "Irrigation Zones"
         Me.TabPageZones.Padding = New System.Windows.Forms.Padding(3)
         '
         'TabPageSchedules
         '
+        Me.TabPageSchedules.Controls.Add(Me.SchedulesSplitContainer)
         Me.TabPageSchedules.Text = "Watering Schedules"
         Me.TabPageSchedules.Padding = New System.Windows.Forms.Padding(3)
         '
         'TabPageSensorsLogs
         '
+        Me.TabPageSensorsLogs.Controls.Add(Me.SensorsLogsSplitContainer)
         Me.TabPageSensorsLogs.Text = "Sensors & System Logs"
         Me.TabPageSensorsLogs.Padding = New System.Windows.Forms.Padding(3)
         '
         'DashboardSplitContainer
         '
+        Me.DashboardSplitContainer.Panel1.Controls.Add(Me.GroupBoxRecentActivity)
+        Me.DashboardSplitContainer.Panel1.Controls.Add(Me.GroupBoxSystemOverview)
+        Me.DashboardSplitContainer.Panel2.Controls.Add(Me.GroupBoxActiveValves)
         Me.DashboardSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DashboardSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
+        Me.DashboardSplitContainer.Size = New System.Drawing.Size(1266, 597)
         Me.DashboardSplitContainer.SplitterDistance = 350
         Me.DashboardSplitContainer.SplitterWidth = 5
         '
         'GroupBoxSystemOverview
         '
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelMasterStatusTitle)
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelMasterStatusValue)
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelActiveZoneCountTitle)
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelActiveZoneCountValue)
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelWaterUsageTitle)
+        Me.GroupBoxSystemOverview.Controls.Add(Me.LabelWaterUsageValue)
         Me.GroupBoxSystemOverview.Text = "System Overview"
         Me.GroupBoxSystemOverview.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupBoxSystemOverview.Height = 180
@@ -364,6 +378,7 @@ Partial Class MainForm
         '
         'GroupBoxActiveValves
         '
+        Me.GroupBoxActiveValves.Controls.Add(Me.DataGridViewActiveValves)
         Me.GroupBoxActiveValves.Text = "Currently Active Valves"
         Me.GroupBoxActiveValves.Dock = System.Windows.Forms.DockStyle.Fill
         '
@@ -377,6 +392,7 @@ Partial Class MainForm
         '
         'GroupBoxRecentActivity
         '
+        Me.GroupBoxRecentActivity.Controls.Add(Me.RichTextBoxRecentActivity)
         Me.GroupBoxRecentActivity.Text = "Recent System Activity (Last 50 Events)"
         Me.GroupBoxRecentActivity.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.GroupBoxRecentActivity.Height = 250
@@ -391,12 +407,16 @@ Partial Class MainForm
         '
         'ZonesSplitContainer
         '
+        Me.ZonesSplitContainer.Panel1.Controls.Add(Me.GroupBoxZoneList)
+        Me.ZonesSplitContainer.Panel2.Controls.Add(Me.GroupBoxZoneConfiguration)
         Me.ZonesSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ZonesSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.ZonesSplitContainer.Size = New System.Drawing.Size(1266, 597)
         Me.ZonesSplitContainer.SplitterDistance = 800
         '
         'GroupBoxZoneList
         '
+        Me.GroupBoxZoneList.Controls.Add(Me.DataGridViewZoneList)
         Me.GroupBoxZoneList.Text = "Configured Irrigation Zones"
         Me.GroupBoxZoneList.Dock = System.Windows.Forms.DockStyle.Fill
         '
@@ -410,6 +430,20 @@ Partial Class MainForm
         '
         'GroupBoxZoneConfiguration
         '
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.LabelZoneId)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.TextBoxZoneId)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.LabelZoneName)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.TextBoxZoneName)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.LabelZoneHardwarePin)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.NumericUpDownZonePin)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.LabelZoneType)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.ComboBoxZoneType)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.LabelZoneMaxFlowRate)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.NumericUpDownZoneMaxFlow)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.ButtonZoneAdd)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.ButtonZoneUpdate)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.ButtonZoneDelete)
+        Me.GroupBoxZoneConfiguration.Controls.Add(Me.ButtonZoneClearForm)
         Me.GroupBoxZoneConfiguration.Text = "Zone Configuration"
         Me.GroupBoxZoneConfiguration.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBoxZoneConfiguration.Padding = New System.Windows.Forms.Padding(10)
@@ -500,12 +534,16 @@ Partial Class MainForm
         '
         'SchedulesSplitContainer
         '
+        Me.SchedulesSplitContainer.Panel1.Controls.Add(Me.GroupBoxScheduleList)
+        Me.SchedulesSplitContainer.Panel2.Controls.Add(Me.GroupBoxScheduleConfiguration)
         Me.SchedulesSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SchedulesSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.SchedulesSplitContainer.Size = New System.Drawing.Size(1266, 597)
         Me.SchedulesSplitContainer.SplitterDistance = 800
         '
         'GroupBoxScheduleList
         '
+        Me.GroupBoxScheduleList.Controls.Add(Me.DataGridViewScheduleList)
         Me.GroupBoxScheduleList.Text = "Active Watering Schedules"
         Me.GroupBoxScheduleList.Dock = System.Windows.Forms.DockStyle.Fill
         '
@@ -519,6 +557,22 @@ Partial Class MainForm
         '
         'GroupBoxScheduleConfiguration
         '
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleId)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.TextBoxScheduleId)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleName)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.TextBoxScheduleName)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleAssignedZone)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.ComboBoxScheduleZone)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleStartTime)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.DateTimePickerScheduleStart)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleDuration)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.NumericUpDownScheduleDuration)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.LabelScheduleDays)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.CheckedListBoxScheduleDays)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.CheckBoxScheduleEnabled)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.ButtonScheduleAdd)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.ButtonScheduleUpdate)
+        Me.GroupBoxScheduleConfiguration.Controls.Add(Me.ButtonScheduleDelete)
         Me.GroupBoxScheduleConfiguration.Text = "Schedule Configuration"
         Me.GroupBoxScheduleConfiguration.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBoxScheduleConfiguration.Padding = New System.Windows.Forms.Padding(10)
@@ -621,18 +675,25 @@ Partial Class MainForm
         '
         'SensorsLogsSplitContainer
         '
+        Me.SensorsLogsSplitContainer.Panel1.Controls.Add(Me.SensorsTopSplitContainer)
+        Me.SensorsLogsSplitContainer.Panel2.Controls.Add(Me.GroupBoxSystemLogs)
         Me.SensorsLogsSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SensorsLogsSplitContainer.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.SensorsLogsSplitContainer.Size = New System.Drawing.Size(1266, 597)
         Me.SensorsLogsSplitContainer.SplitterDistance = 350
         '
         'SensorsTopSplitContainer
         '
+        Me.SensorsTopSplitContainer.Panel1.Controls.Add(Me.GroupBoxSensorList)
+        Me.SensorsTopSplitContainer.Panel2.Controls.Add(Me.GroupBoxSensorThresholds)
         Me.SensorsTopSplitContainer.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SensorsTopSplitContainer.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.SensorsTopSplitContainer.Size = New System.Drawing.Size(1266, 350)
         Me.SensorsTopSplitContainer.SplitterDistance = 600
         '
         'GroupBoxSensorList
         '
+        Me.GroupBoxSensorList.Controls.Add(Me.DataGridViewSensorList)
         Me.GroupBoxSensorList.Text = "Soil Moisture Sensors"
         Me.GroupBoxSensorList.Dock = System.Windows.Forms.DockStyle.Fill
         '
@@ -646,6 +707,13 @@ Partial Class MainForm
         '
         'GroupBoxSensorThresholds
         '
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.LabelSensorAssignedZone)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.ComboBoxSensorZone)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.LabelSensorMinMoisture)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.NumericUpDownSensorMinMoisture)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.LabelSensorMaxMoisture)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.NumericUpDownSensorMaxMoisture)
+        Me.GroupBoxSensorThresholds.Controls.Add(Me.ButtonSensorUpdateThresholds)
         Me.GroupBoxSensorThresholds.Text = "Moisture Threshold Configuration"
         Me.GroupBoxSensorThresholds.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBoxSensorThresholds.Padding = New System.Windows.Forms.Padding(10)
@@ -695,6 +763,9 @@ Partial Class MainForm
         '
         'GroupBoxSystemLogs
         '
+        Me.GroupBoxSystemLogs.Controls.Add(Me.DataGridViewSystemLogs)
+        Me.GroupBoxSystemLogs.Controls.Add(Me.ButtonLogClear)
+        Me.GroupBoxSystemLogs.Controls.Add(Me.ButtonLogExport)
         Me.GroupBoxSystemLogs.Text = "System Event Logs"
         Me.GroupBoxSystemLogs.Dock = System.Windows.Forms.DockStyle.Fill
         '
@@ -776,7 +847,9 @@ Partial Class MainForm
         Me.Controls.Add(Me.MainToolStrip)
         Me.Controls.Add(Me.MainMenuStrip)
         Me.Controls.Add(Me.MainStatusStrip)
+        Me.MainMenuStrip.ResumeLayout(False)
         Me.MainMenuStrip.PerformLayout()
+        Me.MainToolStrip.ResumeLayout(False)
         Me.MainToolStrip.PerformLayout()
         Me.MainStatusStrip.PerformLayout()
         Me.MainTabControl.ResumeLayout(False)

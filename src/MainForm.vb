@@ -79,6 +79,270 @@ Partial Public Class MainForm
         Public Property Sensors As List(Of Sensor) = New List(Of Sensor)()
     End Class
 
+#Region "Form"
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing AndAlso _components IsNot Nothing Then _components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        _zones = New List(Of Zone)()
+        _schedules = New List(Of Schedule)()
+        _sensors = New List(Of Sensor)()
+        _logEntries = New List(Of LogEntry)()
+        _random = New Random()
+        _lastPollTimes = New Dictionary(Of String, DateTime)()
+        For Each picker As ComboBox In {ComboBoxScheduleZone, ComboBoxSensorZone}
+            picker.DisplayMember = "Name"
+            picker.ValueMember = "Id"
+        Next
+        RefreshAll()
+        TimerSystemClock.Start()
+        TimerScheduleEngine.Start()
+        TimerSensorPoller.Start()
+        SetStatus("System Online")
+        AddLog("INFO", "System", "Irrigation controller started.")
+    End Sub
+
+    Private Sub SetStatus(message As String)
+        _statusMessage = message
+        StatusLabelSystemStatus.Text = $"Status: {message}"
+    End Sub
+
+    ''' <summary>
+    ''' Adds an entry to the system log, its grid and the Recent System Activity box (last 50 events).
+    ''' </summary>
+    Private Sub AddLog(level As String, source As String, message As String)
+        _logEntries.Add(New LogEntry(level, source, message))
+        RefreshLogViews()
+    End Sub
+
+    Private Sub RefreshLogViews()
+        DataGridViewSystemLogs.DataSource = _logEntries.ToList()
+        RichTextBoxRecentActivity.Lines = _logEntries.Skip(Math.Max(0, _logEntries.Count - 50)).
+            Select(Function(entry) $"[{entry.Timestamp:HH:mm:ss}] {entry.Level} {entry.Source}: {entry.Message}").ToArray()
+    End Sub
+
+    Private Sub RefreshAll()
+        DataGridViewZoneList.DataSource = _zones.ToList()
+        DataGridViewScheduleList.DataSource = _schedules.Select(Function(s) New With {
+            s.Id, s.Name, s.ZoneId, .StartTime = s.StartTime.ToString("HH:mm"), s.DurationMinutes,
+            .Days = String.Join(", ", s.Days), s.Enabled, s.IsRunning}).ToList()
+        DataGridViewSensorList.DataSource = _sensors.ToList()
+        ComboBoxScheduleZone.DataSource = _zones.ToList()
+        ComboBoxSensorZone.DataSource = _zones.ToList()
+    End Sub
+
+    Private Shared Sub SelectRow(grid As DataGridView, id As String)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("Id").Value) = id)
+        If row IsNot Nothing Then grid.CurrentCell = row.Cells(0)
+    End Sub
+
+    Private Shared Function SelectedId(grid As DataGridView) As String
+        If grid.CurrentRow Is Nothing Then Return Nothing
+        Return CStr(grid.CurrentRow.Cells("Id").Value)
+    End Function
+
+    ' The day list runs Monday…Sunday; DayOfWeek counts from Sunday = 0.
+    Friend Shared Function DayFromListIndex(index As Integer) As DayOfWeek
+        Return CType((index + 1) Mod 7, DayOfWeek)
+    End Function
+
+    Friend Shared Function ListIndexFromDay(day As DayOfWeek) As Integer
+        Return (CInt(day) + 6) Mod 7
+    End Function
+#End Region
+
+#Region "Zones"
+    Private Sub DataGridViewZoneList_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewZoneList.SelectionChanged
+        Dim zone = _zones.Find(Function(z) z.Id = SelectedId(DataGridViewZoneList))
+        If zone Is Nothing Then Return
+        TextBoxZoneId.Text = zone.Id
+        TextBoxZoneName.Text = zone.Name
+        NumericUpDownZonePin.Value = zone.ValveNumber
+        ComboBoxZoneType.SelectedItem = zone.PlantType
+        NumericUpDownZoneMaxFlow.Value = CDec(zone.FlowRate)
+    End Sub
+
+    Private Sub ButtonZoneAdd_Click(sender As Object, e As EventArgs) Handles ButtonZoneAdd.Click
+        If TextBoxZoneName.Text.Trim() = "" Then
+            SetStatus("Zone name is required.")
+            Return
+        End If
+        Dim zone As New Zone(Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), TextBoxZoneName.Text.Trim(),
+                             CInt(NumericUpDownZonePin.Value), ComboBoxZoneType.Text, CDbl(NumericUpDownZoneMaxFlow.Value))
+        _zones.Add(zone)
+        _sensors.Add(New Sensor With {.Id = "S-" & zone.Id, .ZoneId = zone.Id})
+        RefreshAll()
+        SelectRow(DataGridViewZoneList, zone.Id)
+        SetStatus($"Zone '{zone.Name}' added.")
+        AddLog("INFO", "Zones", $"Zone {zone.Id} '{zone.Name}' added on valve {zone.ValveNumber} with its moisture sensor.")
+    End Sub
+
+    Private Sub ButtonZoneUpdate_Click(sender As Object, e As EventArgs) Handles ButtonZoneUpdate.Click
+        Dim zone = _zones.Find(Function(z) z.Id = TextBoxZoneId.Text)
+        If zone Is Nothing Then
+            SetStatus("Select a zone to update.")
+        ElseIf TextBoxZoneName.Text.Trim() = "" Then
+            SetStatus("Zone name is required.")
+        Else
+            zone.Name = TextBoxZoneName.Text.Trim()
+            zone.ValveNumber = CInt(NumericUpDownZonePin.Value)
+            zone.PlantType = ComboBoxZoneType.Text
+            zone.FlowRate = CDbl(NumericUpDownZoneMaxFlow.Value)
+            RefreshAll()
+            SelectRow(DataGridViewZoneList, zone.Id)
+            SetStatus($"Zone '{zone.Name}' updated.")
+            AddLog("INFO", "Zones", $"Zone {zone.Id} '{zone.Name}' updated.")
+        End If
+    End Sub
+
+    Private Sub ButtonZoneDelete_Click(sender As Object, e As EventArgs) Handles ButtonZoneDelete.Click
+        Dim zone = _zones.Find(Function(z) z.Id = TextBoxZoneId.Text)
+        If zone Is Nothing Then
+            SetStatus("Select a zone to delete.")
+            Return
+        End If
+        _zones.Remove(zone)
+        _schedules.RemoveAll(Function(s) s.ZoneId = zone.Id)
+        _sensors.RemoveAll(Function(s) s.ZoneId = zone.Id)
+        RefreshAll()
+        ClearZoneForm()
+        SetStatus($"Zone '{zone.Name}' deleted.")
+        AddLog("INFO", "Zones", $"Zone {zone.Id} '{zone.Name}' deleted with its schedules and sensor.")
+    End Sub
+
+    Private Sub ButtonZoneClearForm_Click(sender As Object, e As EventArgs) Handles ButtonZoneClearForm.Click
+        ClearZoneForm()
+    End Sub
+
+    Private Sub ClearZoneForm()
+        TextBoxZoneId.Clear()
+        TextBoxZoneName.Clear()
+        NumericUpDownZonePin.Value = 0
+        ComboBoxZoneType.SelectedIndex = -1
+        NumericUpDownZoneMaxFlow.Value = 0
+    End Sub
+#End Region
+
+#Region "Schedules"
+    Private Sub DataGridViewScheduleList_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewScheduleList.SelectionChanged
+        Dim schedule = _schedules.Find(Function(s) s.Id = SelectedId(DataGridViewScheduleList))
+        If schedule Is Nothing Then Return
+        TextBoxScheduleId.Text = schedule.Id
+        TextBoxScheduleName.Text = schedule.Name
+        ComboBoxScheduleZone.SelectedValue = schedule.ZoneId
+        DateTimePickerScheduleStart.Value = schedule.StartTime
+        NumericUpDownScheduleDuration.Value = schedule.DurationMinutes
+        For i = 0 To CheckedListBoxScheduleDays.Items.Count - 1
+            CheckedListBoxScheduleDays.SetItemChecked(i, schedule.Days.Contains(DayFromListIndex(i)))
+        Next
+        CheckBoxScheduleEnabled.Checked = schedule.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' Copies the form into the schedule, or returns False with a status message when the form is
+    ''' incomplete.
+    ''' </summary>
+    Private Function ReadScheduleForm(schedule As Schedule) As Boolean
+        If TextBoxScheduleName.Text.Trim() = "" OrElse ComboBoxScheduleZone.SelectedValue Is Nothing OrElse
+                CheckedListBoxScheduleDays.CheckedIndices.Count = 0 Then
+            SetStatus("A schedule needs a name, a zone and at least one day.")
+            Return False
+        End If
+        schedule.Name = TextBoxScheduleName.Text.Trim()
+        schedule.ZoneId = CStr(ComboBoxScheduleZone.SelectedValue)
+        schedule.StartTime = DateTimePickerScheduleStart.Value
+        schedule.DurationMinutes = CInt(NumericUpDownScheduleDuration.Value)
+        schedule.Days = CheckedListBoxScheduleDays.CheckedIndices.Cast(Of Integer)().Select(AddressOf DayFromListIndex).ToList()
+        schedule.Enabled = CheckBoxScheduleEnabled.Checked
+        Return True
+    End Function
+
+    Private Sub ButtonScheduleAdd_Click(sender As Object, e As EventArgs) Handles ButtonScheduleAdd.Click
+        Dim schedule As New Schedule With {.Id = Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()}
+        If Not ReadScheduleForm(schedule) Then Return
+        _schedules.Add(schedule)
+        RefreshAll()
+        SelectRow(DataGridViewScheduleList, schedule.Id)
+        SetStatus($"Schedule '{schedule.Name}' added.")
+        AddLog("INFO", "Schedules", $"Schedule {schedule.Id} '{schedule.Name}' added for zone {schedule.ZoneId}.")
+    End Sub
+
+    Private Sub ButtonScheduleUpdate_Click(sender As Object, e As EventArgs) Handles ButtonScheduleUpdate.Click
+        Dim schedule = _schedules.Find(Function(s) s.Id = TextBoxScheduleId.Text)
+        If schedule Is Nothing Then
+            SetStatus("Select a schedule to update.")
+            Return
+        End If
+        If Not ReadScheduleForm(schedule) Then Return
+        RefreshAll()
+        SelectRow(DataGridViewScheduleList, schedule.Id)
+        SetStatus($"Schedule '{schedule.Name}' updated.")
+        AddLog("INFO", "Schedules", $"Schedule {schedule.Id} '{schedule.Name}' updated.")
+    End Sub
+
+    Private Sub ButtonScheduleDelete_Click(sender As Object, e As EventArgs) Handles ButtonScheduleDelete.Click
+        Dim schedule = _schedules.Find(Function(s) s.Id = TextBoxScheduleId.Text)
+        If schedule Is Nothing Then
+            SetStatus("Select a schedule to delete.")
+            Return
+        End If
+        _schedules.Remove(schedule)
+        RefreshAll()
+        TextBoxScheduleId.Clear()
+        SetStatus($"Schedule '{schedule.Name}' deleted.")
+        AddLog("INFO", "Schedules", $"Schedule {schedule.Id} '{schedule.Name}' deleted.")
+    End Sub
+#End Region
+
+#Region "Sensors and logs"
+    Private Sub DataGridViewSensorList_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewSensorList.SelectionChanged
+        Dim sensor = _sensors.Find(Function(s) s.Id = SelectedId(DataGridViewSensorList))
+        If sensor Is Nothing Then Return
+        ComboBoxSensorZone.SelectedValue = sensor.ZoneId
+        NumericUpDownSensorMinMoisture.Value = CDec(sensor.MinMoisture)
+        NumericUpDownSensorMaxMoisture.Value = CDec(sensor.MaxMoisture)
+    End Sub
+
+    Private Sub ButtonSensorUpdateThresholds_Click(sender As Object, e As EventArgs) Handles ButtonSensorUpdateThresholds.Click
+        Dim sensor = _sensors.Find(Function(s) s.Id = SelectedId(DataGridViewSensorList))
+        If sensor Is Nothing Then
+            SetStatus("Select a sensor to update.")
+        ElseIf NumericUpDownSensorMinMoisture.Value >= NumericUpDownSensorMaxMoisture.Value Then
+            SetStatus("Minimum moisture must be below maximum moisture.")
+        Else
+            sensor.ZoneId = CStr(ComboBoxSensorZone.SelectedValue)
+            sensor.MinMoisture = CDbl(NumericUpDownSensorMinMoisture.Value)
+            sensor.MaxMoisture = CDbl(NumericUpDownSensorMaxMoisture.Value)
+            RefreshAll()
+            SelectRow(DataGridViewSensorList, sensor.Id)
+            SetStatus($"Sensor {sensor.Id} thresholds updated.")
+            AddLog("INFO", "Sensors", $"Sensor {sensor.Id} thresholds set to {sensor.MinMoisture}-{sensor.MaxMoisture}%.")
+        End If
+    End Sub
+
+    Private Sub ButtonLogClear_Click(sender As Object, e As EventArgs) Handles ButtonLogClear.Click
+        _logEntries.Clear()
+        AddLog("INFO", "System", "System log cleared.")
+    End Sub
+
+    Private Sub ButtonLogExport_Click(sender As Object, e As EventArgs) Handles ButtonLogExport.Click
+        Using dialog As New SaveFileDialog With {.Filter = "CSV files (*.csv)|*.csv", .FileName = "system-log.csv"}
+            If dialog.ShowDialog(Me) = DialogResult.OK Then ExportLogs(dialog.FileName)
+        End Using
+    End Sub
+
+    Friend Sub ExportLogs(path As String)
+        Dim quote = Function(text As String) """" & text.Replace("""", """""") & """"
+        Dim lines = {"Timestamp,Level,Source,Message"}.Concat(_logEntries.Select(Function(entry) String.Join(",",
+            quote(entry.Timestamp.ToString("yyyy-MM-dd HH:mm:ss")), quote(entry.Level), quote(entry.Source), quote(entry.Message))))
+        IO.File.WriteAllLines(path, lines)
+        SetStatus($"Log exported to {path}.")
+        AddLog("INFO", "System", $"System log exported to {path}.")
+    End Sub
+#End Region
+
 #Region "1. Advanced Weather Station Integration"
     ' -------------------------------------------------------------------------
     ' 1. ADVANCED WEATHER STATION INTEGRATION & EVAPOTRANSPIRATION
