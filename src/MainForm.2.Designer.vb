@@ -351,6 +351,7 @@ Partial Class MainForm
         Me.LabelMasterStatusValue.ForeColor = System.Drawing.Color.Green
         Me.LabelMasterStatusValue.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Bold)
         Me.LabelMasterStatusValue.Location = New System.Drawing.Point(150, 28)
+        Me.LabelMasterStatusValue.AutoSize = True
         '
         'LabelActiveZoneCountTitle
         '

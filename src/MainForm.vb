@@ -100,6 +100,7 @@ Partial Public Class MainForm
         TimerSystemClock.Start()
         TimerScheduleEngine.Start()
         TimerSensorPoller.Start()
+        MainTabControl_SelectedIndexChanged(Me, e)
         SetStatus("System Online")
         AddLog("INFO", "System", "Irrigation controller started.")
     End Sub
@@ -121,6 +122,8 @@ Partial Public Class MainForm
         DataGridViewSystemLogs.DataSource = _logEntries.ToList()
         RichTextBoxRecentActivity.Lines = _logEntries.Skip(Math.Max(0, _logEntries.Count - 50)).
             Select(Function(entry) $"[{entry.Timestamp:HH:mm:ss}] {entry.Level} {entry.Source}: {entry.Message}").ToArray()
+        RichTextBoxRecentActivity.SelectionStart = RichTextBoxRecentActivity.TextLength
+        RichTextBoxRecentActivity.ScrollToCaret()
     End Sub
 
     Private Sub RefreshAll()
@@ -131,6 +134,7 @@ Partial Public Class MainForm
         DataGridViewSensorList.DataSource = _sensors.ToList()
         ComboBoxScheduleZone.DataSource = _zones.ToList()
         ComboBoxSensorZone.DataSource = _zones.ToList()
+        RefreshDashboard()
     End Sub
 
     Private Shared Sub SelectRow(grid As DataGridView, id As String)
@@ -340,6 +344,170 @@ Partial Public Class MainForm
         IO.File.WriteAllLines(path, lines)
         SetStatus($"Log exported to {path}.")
         AddLog("INFO", "System", $"System log exported to {path}.")
+    End Sub
+#End Region
+
+#Region "Engine, dashboard and simulation"
+    Private _lastEngineTick As DateTime?
+
+    Private Sub TimerScheduleEngine_Tick(sender As Object, e As EventArgs) Handles TimerScheduleEngine.Tick
+        RunScheduleEngine(DateTime.Now)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the water of the running zones since the last tick, then opens each zone with an enabled
+    ''' schedule whose day and time window hold the given time, and closes the others.
+    ''' </summary>
+    Friend Sub RunScheduleEngine(now As DateTime)
+        Dim minutes = If(_lastEngineTick.HasValue, (now - _lastEngineTick.Value).TotalMinutes, 0)
+        _lastEngineTick = now
+        For Each zone In _zones.Where(Function(z) z.IsRunning)
+            zone.WaterUsed += zone.FlowRate * minutes
+        Next
+        For Each schedule In _schedules
+            Dim start = now.Date.Add(schedule.StartTime.TimeOfDay)
+            schedule.IsRunning = Not _emergencyStopActive AndAlso schedule.Enabled AndAlso
+                schedule.Days.Contains(now.DayOfWeek) AndAlso now >= start AndAlso now < start.AddMinutes(schedule.DurationMinutes)
+        Next
+        Dim changed = False
+        For Each zone In _zones
+            Dim running = _schedules.Find(Function(s) s.IsRunning AndAlso s.ZoneId = zone.Id)
+            If (running IsNot Nothing) = zone.IsRunning Then Continue For
+            zone.IsRunning = Not zone.IsRunning
+            changed = True
+            If zone.IsRunning Then
+                AddLog("ACTION", "Engine", $"Valve {zone.ValveNumber} opened for zone '{zone.Name}' by schedule '{running.Name}'.")
+            Else
+                AddLog("ACTION", "Engine", $"Valve {zone.ValveNumber} closed for zone '{zone.Name}'.")
+            End If
+        Next
+        If changed Then RefreshAll() Else RefreshDashboard()
+    End Sub
+
+    Private Sub RefreshDashboard()
+        Dim running = _zones.Where(Function(z) z.IsRunning).ToList()
+        LabelMasterStatusValue.Text = If(_emergencyStopActive, "EMERGENCY STOP", "ONLINE")
+        LabelMasterStatusValue.ForeColor = If(_emergencyStopActive, Color.Red, Color.Green)
+        LabelActiveZoneCountValue.Text = running.Count.ToString()
+        LabelWaterUsageValue.Text = $"{_zones.Sum(Function(z) z.WaterUsed):F1} Gallons"
+        DataGridViewActiveValves.DataSource = running.Select(Function(z) New With {
+            .Valve = z.ValveNumber, .Zone = z.Name, z.PlantType, z.FlowRate, z.WaterUsed}).ToList()
+        StatusLabelActiveZones.Text = $"Active Valves: {running.Count}"
+        StatusProgressBar.Visible = running.Count > 0
+        DataGridViewZoneList.Invalidate()
+    End Sub
+
+    Private Sub TimerSystemClock_Tick(sender As Object, e As EventArgs) Handles TimerSystemClock.Tick
+        StatusLabelSystemTime.Text = $"System Time: {DateTime.Now:HH:mm:ss}"
+    End Sub
+
+    Private Sub MenuStripToolsSimulateSensors_Click(sender As Object, e As EventArgs) Handles MenuStripToolsSimulateSensors.Click
+        _simulatingSensors = MenuStripToolsSimulateSensors.Checked
+        AddLog("INFO", "Sensors", $"Sensor simulation {If(_simulatingSensors, "started", "stopped")}.")
+    End Sub
+
+    Private Sub TimerSensorPoller_Tick(sender As Object, e As EventArgs) Handles TimerSensorPoller.Tick
+        PollSensors(_random, DateTime.Now)
+    End Sub
+
+    ''' <summary>
+    ''' While simulation is on, gives each enabled sensor a new reading and warns outside its band.
+    ''' </summary>
+    Friend Sub PollSensors(random As Random, now As DateTime)
+        If Not _simulatingSensors Then Return
+        For Each sensor In _sensors.Where(Function(s) s.IsEnabled)
+            sensor.Moisture = Math.Round(random.NextDouble() * 100, 1)
+            _lastPollTimes(sensor.Id) = now
+            If sensor.Moisture < sensor.MinMoisture Then
+                AddLog("WARN", "Sensors", $"Sensor {sensor.Id} reads {sensor.Moisture}%: soil is dry (below {sensor.MinMoisture}%).")
+            ElseIf sensor.Moisture > sensor.MaxMoisture Then
+                AddLog("WARN", "Sensors", $"Sensor {sensor.Id} reads {sensor.Moisture}%: soil is saturated (above {sensor.MaxMoisture}%).")
+            End If
+        Next
+        DataGridViewSensorList.Invalidate()
+    End Sub
+
+    Private Sub EmergencyStop_Click(sender As Object, e As EventArgs) Handles MenuStripToolsEmergencyStop.Click, ToolStripButtonEmergencyStop.Click
+        _emergencyStopActive = Not _emergencyStopActive
+        If _emergencyStopActive Then
+            _schedules.ForEach(Sub(s) s.IsRunning = False)
+            _zones.ForEach(Sub(z) z.IsRunning = False)
+            SetStatus("EMERGENCY STOP")
+            AddLog("ALERT", "Safety", "EMERGENCY STOP: all valves closed and all schedules stopped.")
+        Else
+            SetStatus("System Online")
+            AddLog("INFO", "Safety", "Emergency stop released. System ONLINE.")
+        End If
+        RefreshAll()
+    End Sub
+#End Region
+
+#Region "Configuration, menus and toolbar"
+    Private Sub MenuStripFileSaveConfig_Click(sender As Object, e As EventArgs) Handles MenuStripFileSaveConfig.Click
+        Using dialog As New SaveFileDialog With {.Filter = "Irrigation configuration (*.irc)|*.irc", .FileName = "irrigation.irc"}
+            If dialog.ShowDialog(Me) = DialogResult.OK Then SaveConfiguration(dialog.FileName)
+        End Using
+    End Sub
+
+    Private Sub MenuStripFileLoadConfig_Click(sender As Object, e As EventArgs) Handles MenuStripFileLoadConfig.Click
+        Using dialog As New OpenFileDialog With {.Filter = "Irrigation configuration (*.irc)|*.irc|All files (*.*)|*.*"}
+            If dialog.ShowDialog(Me) = DialogResult.OK Then LoadConfiguration(dialog.FileName)
+        End Using
+    End Sub
+
+    Friend Sub SaveConfiguration(path As String)
+        Using stream = IO.File.Create(path)
+            Dim data As New SystemData With {.Zones = _zones, .Schedules = _schedules, .Sensors = _sensors}
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(stream, data)
+        End Using
+        SetStatus($"Configuration saved to {path}.")
+        AddLog("INFO", "Config", $"Configuration saved to {path}.")
+    End Sub
+
+    Friend Sub LoadConfiguration(path As String)
+        Dim data As SystemData
+        Try
+            Using stream = IO.File.OpenRead(path)
+                data = TryCast(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream), SystemData)
+            End Using
+        Catch ex As Runtime.Serialization.SerializationException
+            data = Nothing
+        End Try
+        If data Is Nothing Then
+            SetStatus($"{path} is not a configuration file.")
+            Return
+        End If
+        _zones = data.Zones
+        _schedules = data.Schedules
+        _sensors = data.Sensors
+        RefreshAll()
+        SetStatus($"Configuration loaded from {path}.")
+        AddLog("INFO", "Config", $"Configuration loaded from {path}: {_zones.Count} zones, {_schedules.Count} schedules, {_sensors.Count} sensors.")
+    End Sub
+
+    Private Sub MenuStripFileExit_Click(sender As Object, e As EventArgs) Handles MenuStripFileExit.Click
+        Close()
+    End Sub
+
+    Private Sub MenuStripHelpAbout_Click(sender As Object, e As EventArgs) Handles MenuStripHelpAbout.Click
+        MessageBox.Show(Me, $"Smart Irrigation Controller{Environment.NewLine}Version {Application.ProductVersion}", "About")
+    End Sub
+
+    Private Function TabButtons() As ToolStripButton()
+        Return {ToolStripButtonDashboard, ToolStripButtonZones, ToolStripButtonSchedules, ToolStripButtonSensors}
+    End Function
+
+    Private Sub TabButton_Click(sender As Object, e As EventArgs) Handles ToolStripButtonDashboard.Click, ToolStripButtonZones.Click, ToolStripButtonSchedules.Click, ToolStripButtonSensors.Click
+        MainTabControl.SelectedIndex = Array.IndexOf(TabButtons(), sender)
+        MainTabControl_SelectedIndexChanged(sender, e)
+    End Sub
+
+    ' The button of the tab on show is the checked one, also when its tab was already on show.
+    Private Sub MainTabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles MainTabControl.SelectedIndexChanged
+        Dim buttons = TabButtons()
+        For i = 0 To buttons.Length - 1
+            buttons(i).Checked = (i = MainTabControl.SelectedIndex)
+        Next
     End Sub
 #End Region
 

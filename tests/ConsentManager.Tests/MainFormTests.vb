@@ -191,4 +191,115 @@ Public Class MainFormTests
         Assert.Equal(3, lines.Length)
         Assert.Matches("^""[0-9-]+ [0-9:]+"",""INFO"",""Zones"",""Zone \w+ 'Lawn, """"North""""' added", lines(2))
     End Sub
+
+    ' Monday 14 December 2026, 06:00 to 06:15, on a 2.5 GPM zone.
+    Private Shared ReadOnly Monday6 As New Date(2026, 12, 14, 6, 0, 0)
+
+    Private Sub AddMorningSchedule()
+        AddZone("Front Lawn")
+        form.DateTimePickerScheduleStart.Value = Monday6
+        AddSchedule("Morning", 0)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleEngine_OpensAndClosesTheValve_AndSumsTheWater()
+        AddMorningSchedule()
+        form.RunScheduleEngine(Monday6.AddMinutes(-1))
+        form.RunScheduleEngine(Monday6.AddDays(1).AddMinutes(5))
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+        form.RunScheduleEngine(Monday6)
+        form.RunScheduleEngine(Monday6.AddMinutes(10))
+        Assert.Equal("1", form.LabelActiveZoneCountValue.Text)
+        Assert.Equal("Active Valves: 1", form.StatusLabelActiveZones.Text)
+        Assert.Equal({"Front Lawn"}, Column(form.DataGridViewActiveValves, "Zone"))
+        Assert.Equal("25.0 Gallons", form.LabelWaterUsageValue.Text)
+        form.RunScheduleEngine(Monday6.AddMinutes(15))
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+        Assert.Equal("37.5 Gallons", form.LabelWaterUsageValue.Text)
+        Assert.Empty(Column(form.DataGridViewActiveValves, "Zone"))
+        Assert.Contains("Valve 4 opened for zone 'Front Lawn' by schedule 'Morning'.", Logs())
+        Assert.Contains("Valve 4 closed for zone 'Front Lawn'.", Logs())
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleEngine_ClosesTheValve_WhenTheScheduleIsDisabledOrDeleted()
+        AddMorningSchedule()
+        form.RunScheduleEngine(Monday6)
+        form.CheckBoxScheduleEnabled.Checked = False
+        Click(form.ButtonScheduleUpdate)
+        form.RunScheduleEngine(Monday6.AddMinutes(1))
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+        form.CheckBoxScheduleEnabled.Checked = True
+        Click(form.ButtonScheduleUpdate)
+        form.RunScheduleEngine(Monday6.AddMinutes(2))
+        Assert.Equal("1", form.LabelActiveZoneCountValue.Text)
+        Click(form.ButtonScheduleDelete)
+        form.RunScheduleEngine(Monday6.AddMinutes(3))
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EmergencyStop_ClosesValvesAndHoldsThemShut_UntilReleased()
+        AddMorningSchedule()
+        form.RunScheduleEngine(Monday6)
+        form.ToolStripButtonEmergencyStop.PerformClick()
+        Assert.Equal("EMERGENCY STOP", form.LabelMasterStatusValue.Text)
+        Assert.Equal(Drawing.Color.Red, form.LabelMasterStatusValue.ForeColor)
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+        Assert.Equal("ALERT", Column(form.DataGridViewSystemLogs, "Level").Last())
+        form.RunScheduleEngine(Monday6.AddMinutes(1))
+        Assert.Equal("0", form.LabelActiveZoneCountValue.Text)
+        form.MenuStripToolsEmergencyStop.PerformClick()
+        Assert.Equal("ONLINE", form.LabelMasterStatusValue.Text)
+        form.RunScheduleEngine(Monday6.AddMinutes(2))
+        Assert.Equal("1", form.LabelActiveZoneCountValue.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SimulatedPoll_ReadsEachSensor_AndWarnsOutsideItsBand()
+        For i = 1 To 6
+            AddZone($"Zone {i}")
+        Next
+        form.PollSensors(New Random(3), Date.Now)
+        Assert.All(Column(form.DataGridViewSensorList, "Moisture"), Sub(m) Assert.Equal("50", m))
+        form.MenuStripToolsSimulateSensors.PerformClick()
+        form.PollSensors(New Random(3), Date.Now)
+        Dim expected As New Random(3)
+        Dim readings = Enumerable.Range(0, 6).Select(Function(i) Math.Round(expected.NextDouble() * 100, 1)).ToArray()
+        Assert.Equal(readings.Select(Function(r) r.ToString()), Column(form.DataGridViewSensorList, "Moisture"))
+        Dim messages = Logs()
+        Assert.Equal(readings.Count(Function(r) r < 30), messages.Count(Function(m) m.Contains("soil is dry")))
+        Assert.Equal(readings.Count(Function(r) r > 80), messages.Count(Function(m) m.Contains("soil is saturated")))
+        Assert.Contains(readings, Function(r) r < 30)
+        Assert.Contains(readings, Function(r) r > 80)
+    End Sub
+
+    <Fact>
+    Public Sub SaveThenLoadConfiguration_RestoresZonesSchedulesAndSensors_AndRefusesOtherFiles()
+        AddMorningSchedule()
+        Dim path = IO.Path.GetTempFileName()
+        form.SaveConfiguration(path)
+        Click(form.ButtonZoneDelete)
+        form.LoadConfiguration(path)
+        IO.File.WriteAllText(path, "not a configuration")
+        form.LoadConfiguration(path)
+        IO.File.Delete(path)
+        Assert.Equal($"Status: {path} is not a configuration file.", form.StatusLabelSystemStatus.Text)
+        Assert.Equal({"Front Lawn"}, Column(form.DataGridViewZoneList, "Name"))
+        Assert.Equal({"Morning"}, Column(form.DataGridViewScheduleList, "Name"))
+        Assert.Single(Column(form.DataGridViewSensorList, "Id"))
+        Assert.Equal("Front Lawn", form.ComboBoxScheduleZone.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarButtons_SelectTheirTab_AndOnlyItsButtonIsChecked()
+        form.ToolStripButtonSchedules.PerformClick()
+        form.ToolStripButtonSchedules.PerformClick()
+        Assert.Same(form.TabPageSchedules, form.MainTabControl.SelectedTab)
+        Assert.True(form.ToolStripButtonSchedules.Checked)
+        Assert.False(form.ToolStripButtonDashboard.Checked)
+        form.MainTabControl.SelectedTab = form.TabPageSensorsLogs
+        Assert.True(form.ToolStripButtonSensors.Checked)
+        Assert.False(form.ToolStripButtonSchedules.Checked)
+    End Sub
 End Class
