@@ -250,6 +250,8 @@ Partial Class ConsentManagerForm
         'lblPatientID
         '
         Me.lblPatientID.Location = New System.Drawing.Point(20, 30)
+        Me.lblPatientID.AutoSize = True
+        Me.lblPatientID.Text = "Patient ID"
         '
         'txtPatientID
         '
@@ -258,6 +260,8 @@ Partial Class ConsentManagerForm
         'lblFullName
         '
         Me.lblFullName.Location = New System.Drawing.Point(20, 60)
+        Me.lblFullName.AutoSize = True
+        Me.lblFullName.Text = "Full Name"
         '
         'txtFullName
         '
@@ -266,6 +270,8 @@ Partial Class ConsentManagerForm
         'lblDOB
         '
         Me.lblDOB.Location = New System.Drawing.Point(20, 90)
+        Me.lblDOB.AutoSize = True
+        Me.lblDOB.Text = "Date of Birth"
         '
         'dtpDOB
         '
@@ -274,6 +280,8 @@ Partial Class ConsentManagerForm
         'lblGender
         '
         Me.lblGender.Location = New System.Drawing.Point(20, 120)
+        Me.lblGender.AutoSize = True
+        Me.lblGender.Text = "Gender"
         '
         'txtGender
         '
@@ -282,6 +290,8 @@ Partial Class ConsentManagerForm
         'lblSite
         '
         Me.lblSite.Location = New System.Drawing.Point(20, 150)
+        Me.lblSite.AutoSize = True
+        Me.lblSite.Text = "Site"
         '
         'txtSite
         '
@@ -290,6 +300,8 @@ Partial Class ConsentManagerForm
         'lblContact
         '
         Me.lblContact.Location = New System.Drawing.Point(20, 180)
+        Me.lblContact.AutoSize = True
+        Me.lblContact.Text = "Contact"
         '
         'txtContact
         '
@@ -298,14 +310,20 @@ Partial Class ConsentManagerForm
         'btnInsertPatient
         '
         Me.btnInsertPatient.Location = New System.Drawing.Point(20, 230)
+        Me.btnInsertPatient.Size = New System.Drawing.Size(95, 23)
+        Me.btnInsertPatient.Text = "Add Patient"
         '
         'btnUpdatePatient
         '
         Me.btnUpdatePatient.Location = New System.Drawing.Point(120, 230)
+        Me.btnUpdatePatient.Size = New System.Drawing.Size(95, 23)
+        Me.btnUpdatePatient.Text = "Update Patient"
         '
         'btnDeletePatient
         '
         Me.btnDeletePatient.Location = New System.Drawing.Point(220, 230)
+        Me.btnDeletePatient.Size = New System.Drawing.Size(95, 23)
+        Me.btnDeletePatient.Text = "Delete Patient"
         '
         'TabStudies
         '
@@ -371,6 +389,8 @@ Partial Class ConsentManagerForm
         'lblStudyID
         '
         Me.lblStudyID.Location = New System.Drawing.Point(20, 30)
+        Me.lblStudyID.AutoSize = True
+        Me.lblStudyID.Text = "Study ID"
         '
         'txtStudyID
         '
@@ -379,6 +399,8 @@ Partial Class ConsentManagerForm
         'lblProtocolTitle
         '
         Me.lblProtocolTitle.Location = New System.Drawing.Point(20, 60)
+        Me.lblProtocolTitle.AutoSize = True
+        Me.lblProtocolTitle.Text = "Protocol Title"
         '
         'txtProtocolTitle
         '
@@ -387,6 +409,8 @@ Partial Class ConsentManagerForm
         'lblPrincipalInv
         '
         Me.lblPrincipalInv.Location = New System.Drawing.Point(20, 90)
+        Me.lblPrincipalInv.AutoSize = True
+        Me.lblPrincipalInv.Text = "Principal Investigator"
         '
         'txtPrincipalInv
         '
@@ -395,6 +419,8 @@ Partial Class ConsentManagerForm
         'lblDescription
         '
         Me.lblDescription.Location = New System.Drawing.Point(20, 120)
+        Me.lblDescription.AutoSize = True
+        Me.lblDescription.Text = "Description"
         '
         'txtDescription
         '
@@ -403,6 +429,8 @@ Partial Class ConsentManagerForm
         'btnSaveStudy
         '
         Me.btnSaveStudy.Location = New System.Drawing.Point(20, 160)
+        Me.btnSaveStudy.Size = New System.Drawing.Size(100, 23)
+        Me.btnSaveStudy.Text = "Save Study"
         '
         'TabConsents
         '
@@ -470,6 +498,8 @@ Partial Class ConsentManagerForm
         'lblSelectPatient
         '
         Me.lblSelectPatient.Location = New System.Drawing.Point(20, 30)
+        Me.lblSelectPatient.AutoSize = True
+        Me.lblSelectPatient.Text = "Patient"
         '
         'cmbConsentPatient
         '
@@ -479,6 +509,8 @@ Partial Class ConsentManagerForm
         'lblSelectStudy
         '
         Me.lblSelectStudy.Location = New System.Drawing.Point(20, 60)
+        Me.lblSelectStudy.AutoSize = True
+        Me.lblSelectStudy.Text = "Study"
         '
         'cmbConsentStudy
         '
@@ -488,6 +520,8 @@ Partial Class ConsentManagerForm
         'lblConsentVersion
         '
         Me.lblConsentVersion.Location = New System.Drawing.Point(20, 90)
+        Me.lblConsentVersion.AutoSize = True
+        Me.lblConsentVersion.Text = "Consent Version"
         '
         'txtConsentVersion
         '
@@ -496,6 +530,8 @@ Partial Class ConsentManagerForm
         'lblConsentText
         '
         Me.lblConsentText.Location = New System.Drawing.Point(20, 120)
+        Me.lblConsentText.AutoSize = True
+        Me.lblConsentText.Text = "Consent Text"
         '
         'rtbConsentText
         '
@@ -506,6 +542,8 @@ Partial Class ConsentManagerForm
         'lblESignPwd
         '
         Me.lblESignPwd.Location = New System.Drawing.Point(20, 460)
+        Me.lblESignPwd.AutoSize = True
+        Me.lblESignPwd.Text = "E-Signature Password"
         '
         'txtESignPwd
         '
@@ -515,10 +553,14 @@ Partial Class ConsentManagerForm
         'btnESignSubmit
         '
         Me.btnESignSubmit.Location = New System.Drawing.Point(20, 500)
+        Me.btnESignSubmit.Size = New System.Drawing.Size(150, 23)
+        Me.btnESignSubmit.Text = "E-Sign && Submit"
         '
         'btnSaveConsentDraft
         '
         Me.btnSaveConsentDraft.Location = New System.Drawing.Point(200, 500)
+        Me.btnSaveConsentDraft.Size = New System.Drawing.Size(100, 23)
+        Me.btnSaveConsentDraft.Text = "Save Draft"
         '
         'TabAudit
         '
@@ -579,6 +621,8 @@ Partial Class ConsentManagerForm
         'lblSelectAudit
         '
         Me.lblSelectAudit.Location = New System.Drawing.Point(20, 30)
+        Me.lblSelectAudit.AutoSize = True
+        Me.lblSelectAudit.Text = "Signed Consent"
         '
         'cmbAuditSelect
         '
@@ -588,6 +632,8 @@ Partial Class ConsentManagerForm
         'lblDigitalFingerprint
         '
         Me.lblDigitalFingerprint.Location = New System.Drawing.Point(20, 70)
+        Me.lblDigitalFingerprint.AutoSize = True
+        Me.lblDigitalFingerprint.Text = "Digital Fingerprint"
         '
         'rtbAuditDetails
         '
@@ -598,6 +644,8 @@ Partial Class ConsentManagerForm
         'btnVerifyHash
         '
         Me.btnVerifyHash.Location = New System.Drawing.Point(20, 510)
+        Me.btnVerifyHash.Size = New System.Drawing.Size(100, 23)
+        Me.btnVerifyHash.Text = "Verify Hash"
         '
         'MainStatusStrip
         '

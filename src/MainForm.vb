@@ -148,12 +148,8 @@ Partial Public Class MainForm
     End Function
 
     ' The day list runs Monday…Sunday; DayOfWeek counts from Sunday = 0.
-    Friend Shared Function DayFromListIndex(index As Integer) As DayOfWeek
+    Private Shared Function DayFromListIndex(index As Integer) As DayOfWeek
         Return CType((index + 1) Mod 7, DayOfWeek)
-    End Function
-
-    Friend Shared Function ListIndexFromDay(day As DayOfWeek) As Integer
-        Return (CInt(day) + 6) Mod 7
     End Function
 #End Region
 
@@ -338,10 +334,8 @@ Partial Public Class MainForm
     End Sub
 
     Friend Sub ExportLogs(path As String)
-        Dim quote = Function(text As String) """" & text.Replace("""", """""") & """"
-        Dim lines = {"Timestamp,Level,Source,Message"}.Concat(_logEntries.Select(Function(entry) String.Join(",",
-            quote(entry.Timestamp.ToString("yyyy-MM-dd HH:mm:ss")), quote(entry.Level), quote(entry.Source), quote(entry.Message))))
-        IO.File.WriteAllLines(path, lines)
+        Csv.WriteFile(path, "Timestamp,Level,Source,Message", _logEntries.Select(Function(entry) {
+            entry.Timestamp.ToString("yyyy-MM-dd HH:mm:ss"), entry.Level, entry.Source, entry.Message}))
         SetStatus($"Log exported to {path}.")
         AddLog("INFO", "System", $"System log exported to {path}.")
     End Sub

@@ -11,20 +11,6 @@ Public Class MainFormTests
         form.Dispose()
     End Sub
 
-    Private Function Column(grid As DataGridView, name As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(name).FormattedValue)).ToArray()
-    End Function
-
-    ' A button only clicks while its tab is on show, as for a user.
-    Private Sub Click(button As Button)
-        Dim page As Control = button
-        Do Until TypeOf page Is TabPage
-            page = page.Parent
-        Loop
-        form.MainTabControl.SelectedTab = CType(page, TabPage)
-        button.PerformClick()
-    End Sub
-
     Private Function Logs() As String()
         Return Column(form.DataGridViewSystemLogs, "Message")
     End Function
