@@ -115,10 +115,6 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub AddLog(level As String, source As String, message As String)
         _logEntries.Add(New LogEntry(level, source, message))
-        RefreshLogViews()
-    End Sub
-
-    Private Sub RefreshLogViews()
         DataGridViewSystemLogs.DataSource = _logEntries.ToList()
         RichTextBoxRecentActivity.Lines = _logEntries.Skip(Math.Max(0, _logEntries.Count - 50)).
             Select(Function(entry) $"[{entry.Timestamp:HH:mm:ss}] {entry.Level} {entry.Source}: {entry.Message}").ToArray()
@@ -141,6 +137,10 @@ Partial Public Class MainForm
         Dim row = grid.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells("Id").Value) = id)
         If row IsNot Nothing Then grid.CurrentCell = row.Cells(0)
     End Sub
+
+    Private Shared Function NewId() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+    End Function
 
     Private Shared Function SelectedId(grid As DataGridView) As String
         If grid.CurrentRow Is Nothing Then Return Nothing
@@ -169,7 +169,7 @@ Partial Public Class MainForm
             SetStatus("Zone name is required.")
             Return
         End If
-        Dim zone As New Zone(Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), TextBoxZoneName.Text.Trim(),
+        Dim zone As New Zone(NewId(), TextBoxZoneName.Text.Trim(),
                              CInt(NumericUpDownZonePin.Value), ComboBoxZoneType.Text, CDbl(NumericUpDownZoneMaxFlow.Value))
         _zones.Add(zone)
         _sensors.Add(New Sensor With {.Id = "S-" & zone.Id, .ZoneId = zone.Id})
@@ -260,7 +260,7 @@ Partial Public Class MainForm
     End Function
 
     Private Sub ButtonScheduleAdd_Click(sender As Object, e As EventArgs) Handles ButtonScheduleAdd.Click
-        Dim schedule As New Schedule With {.Id = Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()}
+        Dim schedule As New Schedule With {.Id = NewId()}
         If Not ReadScheduleForm(schedule) Then Return
         _schedules.Add(schedule)
         RefreshAll()
