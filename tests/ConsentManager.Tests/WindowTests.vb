@@ -3,11 +3,16 @@
 Public Class WindowTests
 
     <Fact>
-    Public Sub MainForm_ShowsWithoutException()
+    Public Sub MainForm_ShowsEachTabWithItsControls()
         Using form As New MainForm()
             form.Show()
             Application.DoEvents()
             Assert.True(form.Visible)
+            Assert.True(form.TabPageDashboard.Contains(form.DataGridViewActiveValves))
+            Assert.True(form.TabPageZones.Contains(form.ButtonZoneAdd))
+            Assert.True(form.TabPageSchedules.Contains(form.CheckedListBoxScheduleDays))
+            Assert.True(form.TabPageSensorsLogs.Contains(form.ButtonSensorUpdateThresholds))
+            Assert.True(form.TabPageSensorsLogs.Contains(form.DataGridViewSystemLogs))
         End Using
     End Sub
 
