@@ -1,6 +1,7 @@
 Partial Class ConsentManagerForm
     Inherits System.Windows.Forms.Form
 
+    'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer

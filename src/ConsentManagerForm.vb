@@ -2,8 +2,6 @@
 Partial Public Class ConsentManagerForm
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     ''' <summary>
     ''' WithEvents lets Handles clauses bind to these fields, and assigning a new control to a field
     ''' moves those handlers onto the new object.

@@ -505,9 +505,9 @@ Partial Public Class MainForm
     End Sub
 #End Region
 
-#Region "1. Advanced Weather Station Integration"
+#Region "Advanced Weather Station Integration"
     ' -------------------------------------------------------------------------
-    ' 1. ADVANCED WEATHER STATION INTEGRATION & EVAPOTRANSPIRATION
+    ' ADVANCED WEATHER STATION INTEGRATION & EVAPOTRANSPIRATION
     ' -------------------------------------------------------------------------
 
     Partial Public Class AdvancedOperationsManager
@@ -549,7 +549,7 @@ Partial Public Class MainForm
         Private alertCooldownMinutes As Integer = 60
 
         Public Sub New()
-            ' CRITICAL-004: RESTORE DEFAULTS on fresh start
+            ' Restore defaults on fresh start
             RestoreDefaults()
             Log("INFO", "AdvancedManager", "Irrigation Advanced Operations Manager initialized.")
         End Sub
